@@ -1,0 +1,44 @@
+namespace XtremeCommandBars
+{
+    using System;
+    using System.Runtime.CompilerServices;
+    using System.Runtime.InteropServices;
+
+    /// <summary>
+    /// Base control dispatch interface. Every control interface in this set repeats these members
+    /// with the same DispIds, so a number changed here must be changed in all of them.
+    /// </summary>
+    [TypeLibType((short) 0x1000), Guid("C0DE1860-9E07-4079-924A-4CB1C11FC700"), ComImport, InterfaceType((short) 2)]
+    public interface ICommandBarControl
+    {
+        /// <summary>
+        /// InternalCall with the Runtime code type means no managed body exists. The runtime
+        /// performs the COM dispatch call.
+        /// </summary>
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x10)]
+        void Delete();
+        [return: MarshalAs(UnmanagedType.Interface)]
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(20)]
+        CommandBarControl Copy([In, MarshalAs(UnmanagedType.Interface)] CommandBar Bar, [Optional, In, MarshalAs(UnmanagedType.Struct)] object Before);
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x15)]
+        void SetFocus();
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x16)]
+        void Execute();
+        /// <summary>
+        /// All four edges come back through out parameters, so callers need not initialise them.
+        /// </summary>
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x19)]
+        void GetRect(out int Left, out int Top, out int Right, out int Bottom);
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x1b)]
+        void Reset();
+        /// <summary>
+        /// Recursive is an optional VARIANT. Omitting it sends a missing argument rather than
+        /// false.
+        /// </summary>
+        [return: MarshalAs(UnmanagedType.Interface)]
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x23)]
+        CommandBarControl Clone([Optional, In, MarshalAs(UnmanagedType.Struct)] object Recursive);
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x25)]
+        void SetIconSize([In] int cx, [In] int cy);
+    }
+}

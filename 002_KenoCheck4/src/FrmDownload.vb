@@ -1,0 +1,48 @@
+Imports System.ComponentModel
+Imports System.Net
+
+Public Class FrmDownload
+
+    Private Sub FrmDownload_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Dim client As New WebClient
+
+        On Error Resume Next
+
+        Set_Theme(Me)
+        Make_Ribbon_Window(Ribbon)
+
+    End Sub
+
+
+    Public Sub client_ProgressChanged(sender As Object, e As DownloadProgressChangedEventArgs)
+        ' If the total size is unknown or zero, the percentage falls outside 0 to 100 and setting
+        ' the bar fails; execution resumes so the byte label still updates.
+        On Error Resume Next
+
+        Dim mBytesIn As Double
+        Dim mTotalBytes As Double
+
+        mBytesIn = Double.Parse(e.BytesReceived.ToString())
+        mTotalBytes = Double.Parse(e.TotalBytesToReceive.ToString())
+
+        ' Example: 512 of 2048 bytes gives 25.
+        Dim aktProzent = (mBytesIn / mTotalBytes) * 100
+
+        ProgressBar1.Value = Integer.Parse(Math.Truncate(aktProzent).ToString())
+
+        lblBytes.Text = e.BytesReceived.ToString() & " / " & e.TotalBytesToReceive.ToString() & " Bytes"
+
+    End Sub
+
+    Private Sub client_DownloadFileCompleted(sender As Object, e As AsyncCompletedEventArgs)
+        CPro1.Visible = False
+
+        MsgBox("Beenden Sie Kenocheck um das Update durchzuführen!")
+
+        UpdateReadyToInstall = True
+
+        Me.Close()
+
+    End Sub
+
+End Class

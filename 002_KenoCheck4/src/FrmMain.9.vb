@@ -1,0 +1,483 @@
+Imports System.Threading
+Imports System.Data.SqlClient
+Imports System.Drawing.Imaging
+Imports System.Data.OleDb
+
+Partial Public Class FrmMain
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Group colours can only be picked while coFarben is at index 4. Box LastTTn stores its colour
+    ''' in UserColor(n+1), and the grid is redrawn with the current range.
+    ''' </summary>
+    Private Sub LastTT0_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles LastTT0.MouseClick
+        If coFarben.SelectedIndex = 4 Then
+            ColorDialog1.ShowDialog()
+
+            ' Black counts as no choice, so it can never be stored as a group colour.
+            If ColorDialog1.Color <> Color.Black Then
+                LastTT0.BackColor = ColorDialog1.Color
+                UserColor1 = ColorDialog1.Color
+                FillKenoGrid(CoVon.Text, CoBis.Text)
+            End If
+        End If
+    End Sub
+
+    Private Sub LastTT1_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles LastTT1.MouseClick
+        If coFarben.SelectedIndex = 4 Then
+            ColorDialog1.ShowDialog()
+
+            If ColorDialog1.Color <> Color.Black Then
+                LastTT1.BackColor = ColorDialog1.Color
+                UserColor2 = ColorDialog1.Color
+                FillKenoGrid(CoVon.Text, CoBis.Text)
+            End If
+        End If
+    End Sub
+
+    Private Sub LastTT2_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles LastTT2.MouseClick
+        If coFarben.SelectedIndex = 4 Then
+            ColorDialog1.ShowDialog()
+
+            If ColorDialog1.Color <> Color.Black Then
+                LastTT2.BackColor = ColorDialog1.Color
+                UserColor3 = ColorDialog1.Color
+                FillKenoGrid(CoVon.Text, CoBis.Text)
+            End If
+        End If
+    End Sub
+
+    Private Sub LastTT3_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles LastTT3.MouseClick
+        If coFarben.SelectedIndex = 4 Then
+            ColorDialog1.ShowDialog()
+
+            If ColorDialog1.Color <> Color.Black Then
+                LastTT3.BackColor = ColorDialog1.Color
+                UserColor4 = ColorDialog1.Color
+                FillKenoGrid(CoVon.Text, CoBis.Text)
+            End If
+        End If
+    End Sub
+
+    Private Sub LastTT4_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles LastTT4.MouseClick
+        If coFarben.SelectedIndex = 4 Then
+            ColorDialog1.ShowDialog()
+
+            If ColorDialog1.Color <> Color.Black Then
+                LastTT4.BackColor = ColorDialog1.Color
+                UserColor5 = ColorDialog1.Color
+                FillKenoGrid(CoVon.Text, CoBis.Text)
+            End If
+        End If
+    End Sub
+
+    Private Sub LastTT5_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles LastTT5.MouseClick
+        If coFarben.SelectedIndex = 4 Then
+            ColorDialog1.ShowDialog()
+
+            If ColorDialog1.Color <> Color.Black Then
+                LastTT5.BackColor = ColorDialog1.Color
+                UserColor6 = ColorDialog1.Color
+                FillKenoGrid(CoVon.Text, CoBis.Text)
+            End If
+        End If
+    End Sub
+
+    Private Sub LastTT6_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles LastTT6.MouseClick
+        If coFarben.SelectedIndex = 4 Then
+            ColorDialog1.ShowDialog()
+
+            If ColorDialog1.Color <> Color.Black Then
+                LastTT6.BackColor = ColorDialog1.Color
+                UserColor7 = ColorDialog1.Color
+                FillKenoGrid(CoVon.Text, CoBis.Text)
+            End If
+        End If
+    End Sub
+
+    Private Sub LastTT7_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles LastTT7.MouseClick
+        If coFarben.SelectedIndex = 4 Then
+            ColorDialog1.ShowDialog()
+
+            If ColorDialog1.Color <> Color.Black Then
+                LastTT7.BackColor = ColorDialog1.Color
+                UserColor8 = ColorDialog1.Color
+                FillKenoGrid(CoVon.Text, CoBis.Text)
+            End If
+        End If
+    End Sub
+
+    Private Sub LastTT8_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles LastTT8.MouseClick
+        If coFarben.SelectedIndex = 4 Then
+            ColorDialog1.ShowDialog()
+
+            If ColorDialog1.Color <> Color.Black Then
+                LastTT8.BackColor = ColorDialog1.Color
+                UserColor9 = ColorDialog1.Color
+                FillKenoGrid(CoVon.Text, CoBis.Text)
+            End If
+        End If
+    End Sub
+
+    Private Sub LastTT9_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles LastTT9.MouseClick
+        If coFarben.SelectedIndex = 4 Then
+            ColorDialog1.ShowDialog()
+
+            If ColorDialog1.Color <> Color.Black Then
+                LastTT9.BackColor = ColorDialog1.Color
+                UserColor10 = ColorDialog1.Color
+                FillKenoGrid(CoVon.Text, CoBis.Text)
+            End If
+        End If
+    End Sub
+
+    Private Sub lblDownload_LinkClicked(sender As Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblDownload.LinkClicked
+        FrmDownload.Show()
+    End Sub
+
+    ''' <summary>
+    ''' One-shot timer: it turns itself off on its first tick.
+    ''' </summary>
+    Private Sub Timer1_Tick(sender As Object, e As System.EventArgs) Handles Timer1.Tick
+        Timer1.Enabled = False
+    End Sub
+
+    Private Sub Timer2_Tick(sender As Object, e As System.EventArgs) Handles Timer2.Tick
+
+        Dim dtmNow As Date
+        Dim sVal As String
+        Dim intMnTest As Long
+
+
+        dtmNow = Now
+
+        ' After a close is requested, the label and tray text stop updating.
+        If Not AppClosing Then
+            Dim timeDiff As TimeSpan
+            Dim dtmNext As Date
+            Dim LngInh As Long
+
+            ' Builds today's date in day.month.year form and appends DrawDate; the string is
+            ' converted to a Date using the current culture.
+            dtmNext = Now.Day.ToString + "." + Now.Month.ToString + "." + Now.Year.ToString + " " + DrawDate
+
+            ' Once today's draw time has passed, the countdown targets the same time tomorrow, so
+            ' timeDiff is never negative.
+            If dtmNext < dtmNow Then dtmNext = dtmNext.AddDays(1)
+
+            timeDiff = dtmNext.Subtract(dtmNow)
+
+            ' Shows days:hours:minutes:seconds with each part padded to two digits; for example, 1
+            ' hour 5 minutes 9 seconds gives "00:01:05:09".
+            sVal = Add_Zeros(CType(timeDiff.Days, Integer).ToString) + ":" + Add_Zeros(CType(timeDiff.Hours, Integer).ToString) + ":" +
+                Add_Zeros(CType(timeDiff.Minutes, Integer).ToString) + ":" + Add_Zeros(CType(timeDiff.Seconds, Integer).ToString)
+
+
+            lblCountDown.Text = sVal
+            TrayIcon1.Text = "Kenocheck 3" & Chr(10) & "Nächste Ziehung in " & sVal
+
+            ' This only fires on a tick that lands exactly on 2 minutes 0 seconds before the draw.
+            ' If no tick falls within that second, neither the alarm nor the auto update starts
+            ' for this draw.
+            If timeDiff.Days = 0 And timeDiff.Hours = 0 And timeDiff.Minutes = 2 And timeDiff.Seconds = 0 Then
+                With Screen.PrimaryScreen
+                    ' The height difference between the screen and its working area is the bottom
+                    ' band reserved outside the working area. It is used to keep the alarm above
+                    ' that band.
+                    intMnTest = .Bounds.Height - .WorkingArea.Height
+                End With
+
+
+                ' The alarm starts at the right screen edge, fully off-screen, and Timer3 slides
+                ' it left from here.
+                Opavalue = Screen.PrimaryScreen.Bounds.Width
+                ' Sets the alarm's top so its bottom edge rests on that band; for example, 1080 -
+                ' 200 - 40 gives 840.
+                LngInh = Screen.PrimaryScreen.Bounds.Height - FrmAlarm.Height - intMnTest
+
+                If ShowZiehungsMessage = 1 Then
+                    Timer3.Enabled = True
+                    'Alarm anzeigen
+                    FrmAlarm.Show()
+
+                    ' The position is set after Show so the shown form starts off-screen before
+                    ' Timer3 moves it.
+                    FrmAlarm.DesktopLocation = New System.Drawing.Point(CInt(Opavalue), CInt(LngInh))
+                End If
+
+                ' The results refresh is scheduled whether or not the alarm message is enabled.
+                tmrAutoUpdate.Enabled = True
+            End If
+
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Pads a one-character value to two characters. Longer values, such as day counts over 99, are
+    ''' returned unchanged.
+    ''' </summary>
+    Private Function Add_Zeros(ByVal sVal As String) As String
+
+        Select Case Len(sVal)
+            Case 1
+                Add_Zeros = "0" & sVal
+            Case 2
+                Add_Zeros = sVal
+            Case Else
+                Add_Zeros = sVal
+        End Select
+
+    End Function
+
+    Private Sub TrayIcon1_MouseDoubleClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles TrayIcon1.MouseDoubleClick
+        Me.Show()
+    End Sub
+
+    ''' <summary>
+    ''' A left click restores the window, and a right click opens the tray menu at the cursor.
+    ''' </summary>
+    Private Sub TrayIcon1_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles TrayIcon1.MouseDown
+        If e.Button = Windows.Forms.MouseButtons.Right Then
+            MenuTray.Show(Windows.Forms.Cursor.Position)
+        End If
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            Me.Show()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Slides the alarm left 20 pixels per tick. Once it passes the right-aligned position, it
+    ''' snaps there and the timer stops. For example, with a 1920-pixel screen and a 300-pixel
+    ''' alarm, it stops at 1620.
+    ''' </summary>
+    Private Sub Timer3_Tick(sender As Object, e As System.EventArgs) Handles Timer3.Tick
+
+        FrmAlarm.DesktopLocation = New System.Drawing.Point(CInt(Opavalue), FrmAlarm.Top)
+
+        ' The check runs after the move, so the last step may overshoot. The snap below corrects
+        ' the overshoot in the same tick.
+        If Opavalue < (Screen.PrimaryScreen.Bounds.Width - FrmAlarm.Width) Then
+            Timer3.Enabled = False
+            FrmAlarm.DesktopLocation = New System.Drawing.Point((Screen.PrimaryScreen.Bounds.Width - FrmAlarm.Width), FrmAlarm.Top)
+        End If
+
+        Opavalue = Opavalue - 20
+    End Sub
+
+    Private Sub Button1_Click(sender As Object, e As System.EventArgs)
+
+    End Sub
+
+    Private Sub Button1_Click_1(sender As Object, e As System.EventArgs) Handles Button1.Click
+
+        Read_From_WebPage()
+
+    End Sub
+
+    Private Sub tmrAutoUpdate_Tick(sender As Object, e As System.EventArgs) Handles tmrAutoUpdate.Tick
+        ' The timer is a one-shot: disabling it first means each enable runs one update.
+        tmrAutoUpdate.Enabled = False
+        ' The flag is set before the update starts so the update code can tell it was triggered
+        ' automatically.
+        AutoUpdateRunning = True
+
+        Ziehunge_Akatualisieren(0)
+
+    End Sub
+
+    Private Sub ImageManager_Enter(sender As Object, e As System.EventArgs)
+
+    End Sub
+
+    ''' <summary>
+    ''' Same slide-in as Timer3, but for FrmAutoUpdate. It shares Opavalue with Timer3, so it starts
+    ''' from whatever value Opavalue holds when it is enabled.
+    ''' </summary>
+    Private Sub Timer4_Tick(sender As Object, e As System.EventArgs) Handles Timer4.Tick
+        FrmAutoUpdate.DesktopLocation = New System.Drawing.Point(CInt(Opavalue), FrmAutoUpdate.Top)
+
+        If Opavalue < (Screen.PrimaryScreen.Bounds.Width - FrmAutoUpdate.Width) Then
+            Timer4.Enabled = False
+            FrmAutoUpdate.DesktopLocation = New System.Drawing.Point((Screen.PrimaryScreen.Bounds.Width - FrmAutoUpdate.Width), FrmAutoUpdate.Top)
+        End If
+
+        Opavalue = Opavalue - 20
+    End Sub
+
+    Private Sub Button2_Click(sender As Object, e As System.EventArgs) Handles Button2.Click
+        FrmUpdateNumbers.Show()
+    End Sub
+
+    Private Sub ToolStripMenuItem1_Click(sender As Object, e As System.EventArgs) Handles ToolStripMenuItem1.Click
+        Process.Start("https://www.facebook.com/examplesoft")
+    End Sub
+
+    Private Sub JetztCYRELINAufTwitterFolgenToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles JetztCYRELINAufTwitterFolgenToolStripMenuItem.Click
+        Process.Start("https://www.twitter.com/examplesoft")
+
+    End Sub
+
+
+    Private Sub JetztCYRELINAufGoogleFolgenToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles JetztCYRELINAufGoogleFolgenToolStripMenuItem.Click
+        Process.Start("https://plus.google.com/+ExamplesoftPage")
+    End Sub
+
+    Private Sub SchließenToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles SchließenToolStripMenuItem.Click
+        AppClosing = True
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Dispatches on the ribbon control ID. IDs 1024 and 1025 both use Panel1 and switch between
+    ''' the grid and the chart, while 1026 and 1027 show the other panels.
+    ''' </summary>
+    Private Sub Ribbon_Execute(sender As Object, e As AxXtremeCommandBars._DCommandBarsEvents_ExecuteEvent) Handles Ribbon.Execute
+        Dim ctrl As XtremeCommandBars.ICommandBarControl
+        'Controll prüfen
+        ctrl = e.control
+
+        Select Case ctrl.Id             'ID holen
+            '"Start"
+            Case 1024
+                Panel1.Visible = True
+                Panel2.Visible = False
+                Panel3.Visible = False
+
+                ChartTopTen.Visible = False
+                GridKeno.Visible = True
+            Case 1025
+                Panel1.Visible = True
+                Panel2.Visible = False
+                Panel3.Visible = False
+
+                ChartTopTen.Visible = True
+                GridKeno.Visible = False
+
+            Case 1026
+                Panel1.Visible = False
+                Panel2.Visible = True
+                Panel3.Visible = False
+            Case 1027
+                Panel1.Visible = False
+                Panel2.Visible = False
+                Panel3.Visible = True
+            Case 1020   'Demo
+                FrmDemo.Show()
+            Case 1021
+                Process.Start("https://www.facebook.com/examplesoft")
+            Case 1022
+                Process.Start("https://plus.google.com/+ExamplesoftPage")
+            Case 1023
+                Process.Start("https://www.twitter.com/examplesoft")
+            ' AppClosing is set before Close so the countdown stops updating during shutdown.
+            Case 1001
+                AppClosing = True
+                Me.Close()
+            Case 1003
+                FrmDemo.Show()
+            Case 1011
+                FrmAbout.Show(Me)
+            Case 1006
+                FrmGewinnAuskunft.Show()
+            Case 1013
+                FrmTipp.Show()
+            Case 1012
+                FrmKombis.Show()
+            Case 1010       'Hilfe
+                ' The help file is expected next to the executable.
+                Help.ShowHelp(Me, My.Application.Info.DirectoryPath + "\Hilfe.chm", "")
+
+            Case 1008
+                If ServerProtokollierung = True Then
+                    'Log-Datei anzeigen
+                    FrmLog.Show()
+                    ' The log is cleared after the form is shown, so the test ping writes into an
+                    ' empty log.
+                    FrmLog.txtLog.Text = ""
+                    DoTestPing()
+                Else
+                    FrmDemo.Show()
+                End If
+            Case 1005
+                FrmDemo.Show()
+            Case 1019
+                FrmDemo.Show()
+            Case 1018
+                FrmDemo.Show()
+        End Select
+    End Sub
+
+
+    Private Sub FrmMain_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs)
+
+    End Sub
+
+    ''' <summary>
+    ''' IsBusy suppresses recalculation while the lists are being filled. Statistic 5 also needs its
+    ''' column visibility reapplied.
+    ''' </summary>
+    Private Sub CoStatistik_SelectedIndexChanged_1(sender As Object, e As System.EventArgs)
+        If IsBusy = True Then Exit Sub
+        Get_Statistik(CoStatistik.SelectedIndex)
+
+        If CoStatistik.SelectedIndex = 5 Then
+            Call ColsVisible(CoAnzeige.SelectedIndex)
+        End If
+    End Sub
+
+    Private Sub CoZiehungen_SelectedIndexChanged_1(sender As Object, e As System.EventArgs)
+        If IsBusy = True Then Exit Sub
+
+        Get_Statistik(CoStatistik.SelectedIndex)
+
+        If CoStatistik.SelectedIndex = 5 Then
+            Call ColsVisible(CoAnzeige.SelectedIndex)
+        End If
+
+    End Sub
+
+    Private Sub CoZahl_SelectedIndexChanged_1(sender As Object, e As System.EventArgs)
+        If IsBusy = True Then Exit Sub
+
+        Get_Statistik(CoStatistik.SelectedIndex)
+
+        If CoStatistik.SelectedIndex = 5 Then
+            Call ColsVisible(CoAnzeige.SelectedIndex)
+        End If
+
+    End Sub
+
+    Private Sub CoMinimum_SelectedIndexChanged_1(sender As Object, e As System.EventArgs)
+        If IsBusy = True Then Exit Sub
+
+        Get_Statistik(CoStatistik.SelectedIndex)
+
+        If CoStatistik.SelectedIndex = 5 Then
+            Call ColsVisible(CoAnzeige.SelectedIndex)
+        End If
+
+    End Sub
+
+    Private Sub CoAnzeige_SelectedIndexChanged_1(sender As Object, e As System.EventArgs)
+        If IsBusy = True Then Exit Sub
+
+        Get_Statistik(CoStatistik.SelectedIndex)
+
+        If CoStatistik.SelectedIndex = 5 Then
+            Call ColsVisible(CoAnzeige.SelectedIndex)
+        End If
+
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+End Class
