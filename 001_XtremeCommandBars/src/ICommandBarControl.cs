@@ -40,5 +40,23 @@ namespace XtremeCommandBars
         CommandBarControl Clone([Optional, In, MarshalAs(UnmanagedType.Struct)] object Recursive);
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x25)]
         void SetIconSize([In] int cx, [In] int cy);
+        /// <summary>
+        /// The command Id that Execute reports; the caller dispatches on it.
+        /// </summary>
+        [DispId(0x1f0)]
+        int Id { get; }
+        [DispId(0x1f1)]
+        string Caption { [return: MarshalAs(UnmanagedType.BStr)] get; [param: MarshalAs(UnmanagedType.BStr)] set; }
+        [DispId(0x1f2)]
+        int IconId { get; set; }
+        [DispId(0x1f3)]
+        XTPButtonStyle Style { get; set; }
+        [DispId(0x1f4)]
+        bool Visible { get; set; }
+        /// <summary>
+        /// The bar that a popup control opens, such as the system button's menu or backstage view.
+        /// </summary>
+        [DispId(0x1f5)]
+        CommandBar CommandBar { [return: MarshalAs(UnmanagedType.Interface)] get; [param: MarshalAs(UnmanagedType.Interface)] set; }
     }
 }

@@ -426,6 +426,9 @@ namespace XtremeCommandBars
         XPCOLOR_SPLITTER_FACE = 55,
         XPCOLOR_LABEL = 56,
         XPCOLOR_STATICFRAME = 57,
+        XTP_COLOR_GRIPPER_ACTIVE_VS2005 = 58,
+        XTP_COLOR_MENUBAR_GRADIENT_VS2005 = 59,
+        XTP_COLOR_3DFACE_SHADOW_VS2013 = 60,
     }
 
     [System.Runtime.InteropServices.GuidAttribute("C0DE1860-F635-46F2-8DDF-8A57EDB13A95")]

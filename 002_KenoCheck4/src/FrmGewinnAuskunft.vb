@@ -376,7 +376,7 @@ Public Class FrmGewinnAuskunft
             Case 2
                 If Einsatz = 1 Then
                     If Treffer = 2 Then
-                        lBetrag = 2
+                        lBetrag = 6
                     End If
                 End If
                 If Einsatz = 2 Then

@@ -207,7 +207,7 @@ NextCycle:
         Next
     End Function
 
-    Private Sub FrmMain_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub FrmMain_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
 
         ' A user close is turned into a hide unless AppClosing is set, so the form stays alive.
         ' The settings below are still written on every such hide, not only when the application

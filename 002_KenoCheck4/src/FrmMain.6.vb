@@ -14,7 +14,7 @@ Imports System.Reflection
 Partial Public Class FrmMain
     Inherits System.Windows.Forms.Form
 
-    Private Sub FrmMain_Load(sender As Object, e As EventArgs)
+    Private Sub FrmMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Text = "KenoCheck " + Application.ProductVersion + " *****DEMO VERSION*****"
         Make_Ribbon()
         Call CreateBackstageView()
@@ -400,7 +400,7 @@ Partial Public Class FrmMain
         GlobalBackColor = Ribbon.GetSpecialColor(XTPColorManagerColor.XTP_COLOR_GRIPPER_ACTIVE_VS2005)
         GlobalButtonColor = Ribbon.GetSpecialColor(XTPColorManagerColor.XTP_COLOR_MENUBAR_GRADIENT_VS2005)
 
-        GlobalForeColor = Ribbon.GetSpecialColor(XTPColorManagerColor.XTP_COLOR_MENUBAR_TEXT)
+        GlobalForeColor = Ribbon.GetSpecialColor(XTPColorManagerColor.XPCOLOR_MENUBAR_TEXT)
 
         ' Set_Theme reads the global colours set above. The panels are recoloured afterwards, and
         ' the options page last.

@@ -116,7 +116,7 @@ Partial Public Class FrmMain
         Ribbon.PaintManager.RefreshMetrics()
     End Sub
 
-    Private Sub FrmMain_Resize(sender As Object, e As EventArgs)
+    Private Sub FrmMain_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
         Dim RibbonRect As RECTRibbon
         ' Any error during layout is skipped and the remaining sizing still runs.
         On Error Resume Next

@@ -417,7 +417,7 @@ Partial Public Class FrmMain
     ''' IsBusy suppresses recalculation while the lists are being filled. Statistic 5 also needs its
     ''' column visibility reapplied.
     ''' </summary>
-    Private Sub CoStatistik_SelectedIndexChanged_1(sender As Object, e As System.EventArgs)
+    Private Sub CoStatistik_SelectedIndexChanged_1(sender As Object, e As System.EventArgs) Handles CoStatistik.SelectedIndexChanged
         If IsBusy = True Then Exit Sub
         Get_Statistik(CoStatistik.SelectedIndex)
 
@@ -426,18 +426,7 @@ Partial Public Class FrmMain
         End If
     End Sub
 
-    Private Sub CoZiehungen_SelectedIndexChanged_1(sender As Object, e As System.EventArgs)
-        If IsBusy = True Then Exit Sub
-
-        Get_Statistik(CoStatistik.SelectedIndex)
-
-        If CoStatistik.SelectedIndex = 5 Then
-            Call ColsVisible(CoAnzeige.SelectedIndex)
-        End If
-
-    End Sub
-
-    Private Sub CoZahl_SelectedIndexChanged_1(sender As Object, e As System.EventArgs)
+    Private Sub CoZiehungen_SelectedIndexChanged_1(sender As Object, e As System.EventArgs) Handles CoZiehungen.SelectedIndexChanged
         If IsBusy = True Then Exit Sub
 
         Get_Statistik(CoStatistik.SelectedIndex)
@@ -448,7 +437,7 @@ Partial Public Class FrmMain
 
     End Sub
 
-    Private Sub CoMinimum_SelectedIndexChanged_1(sender As Object, e As System.EventArgs)
+    Private Sub CoZahl_SelectedIndexChanged_1(sender As Object, e As System.EventArgs) Handles CoZahl.SelectedIndexChanged
         If IsBusy = True Then Exit Sub
 
         Get_Statistik(CoStatistik.SelectedIndex)
@@ -459,7 +448,18 @@ Partial Public Class FrmMain
 
     End Sub
 
-    Private Sub CoAnzeige_SelectedIndexChanged_1(sender As Object, e As System.EventArgs)
+    Private Sub CoMinimum_SelectedIndexChanged_1(sender As Object, e As System.EventArgs) Handles CoMinimum.SelectedIndexChanged
+        If IsBusy = True Then Exit Sub
+
+        Get_Statistik(CoStatistik.SelectedIndex)
+
+        If CoStatistik.SelectedIndex = 5 Then
+            Call ColsVisible(CoAnzeige.SelectedIndex)
+        End If
+
+    End Sub
+
+    Private Sub CoAnzeige_SelectedIndexChanged_1(sender As Object, e As System.EventArgs) Handles CoAnzeige.SelectedIndexChanged
         If IsBusy = True Then Exit Sub
 
         Get_Statistik(CoStatistik.SelectedIndex)

@@ -1,0 +1,75 @@
+Namespace Printing
+
+    ''' <summary>
+    ''' Prints a plain text with a PrintDocument after the print dialog. Lines end with CRLF or LF,
+    ''' tabs separate columns; each column is as wide as its widest cell. The title heads the first
+    ''' page, and further pages follow while lines are left.
+    ''' </summary>
+    Public Class PrintText
+        Private WithEvents Dokument As New System.Drawing.Printing.PrintDocument
+        Private Zeilen() As String
+        Private ZeileNr As Integer
+
+        Public Title As String = ""
+        Public Landscape As Boolean
+
+        Public Sub New(sText As String)
+            Zeilen = Split(Replace(sText & "", vbCrLf, vbLf), vbLf)
+        End Sub
+
+        ''' <summary>
+        ''' Shows the print dialog and prints on OK; Cancel prints nothing.
+        ''' </summary>
+        Public Sub PrintDialog()
+            Dim Dialog As New System.Windows.Forms.PrintDialog
+
+            Dokument.DocumentName = Title
+            Dokument.DefaultPageSettings.Landscape = Landscape
+            Dialog.Document = Dokument
+            If Dialog.ShowDialog() = DialogResult.OK Then Dokument.Print()
+        End Sub
+
+        Private Sub Dokument_BeginPrint(sender As Object, e As System.Drawing.Printing.PrintEventArgs) Handles Dokument.BeginPrint
+            ZeileNr = 0
+        End Sub
+
+        Private Sub Dokument_PrintPage(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs) Handles Dokument.PrintPage
+            Dim MyFont As New Font("Arial", 10)
+            Dim hBold As New Font("Arial", 12, FontStyle.Bold)
+            Dim sf As New StringFormat
+            Dim Breiten As New List(Of Single)
+            Dim Zelle() As String
+            Dim i As Integer
+            Dim X As Single = e.MarginBounds.Left
+            Dim Y As Single = e.MarginBounds.Top
+            Dim lineHeight As Single = MyFont.GetHeight(e.Graphics)
+
+            ' Column widths from all lines, so every page lines up alike; an empty cell still
+            ' takes its column.
+            For Each sZeile As String In Zeilen
+                Zelle = Split(sZeile, vbTab)
+                For i = 0 To UBound(Zelle) - 1
+                    If Breiten.Count <= i Then Breiten.Add(0)
+                    Breiten(i) = Math.Max(Breiten(i), e.Graphics.MeasureString(Zelle(i) & " ", MyFont).Width)
+                Next
+            Next
+            If Breiten.Count > 0 Then sf.SetTabStops(0, Breiten.ToArray())
+
+            If ZeileNr = 0 And Title <> "" Then
+                e.Graphics.DrawString(Title, hBold, Brushes.Black, X, Y)
+                Y += hBold.GetHeight(e.Graphics) + lineHeight
+            End If
+            Do While ZeileNr <= UBound(Zeilen) And Y + lineHeight <= e.MarginBounds.Bottom
+                e.Graphics.DrawString(Zeilen(ZeileNr), MyFont, Brushes.Black, X, Y, sf)
+                Y += lineHeight
+                ZeileNr += 1
+            Loop
+            e.HasMorePages = ZeileNr <= UBound(Zeilen)
+
+            MyFont.Dispose()
+            hBold.Dispose()
+            sf.Dispose()
+        End Sub
+    End Class
+
+End Namespace

@@ -1,0 +1,29 @@
+#!/bin/bash
+# Stand-in for the network and desktop the program expects: runs COMMAND... in a network namespace
+# whose hosts file points keno.de, www.keno.de, www.lotto-bayern.de, updates.example and
+# www.google.de at 127.0.0.1, where server.py answers (https with a self-signed certificate that the
+# temporary HOME's Mono store trusts), under Xvfb with German culture. Exits with COMMAND's code.
+# Usage: stubs/run.sh COMMAND...   (as root; from any folder)
+here=$(cd "$(dirname "$0")" && pwd)
+ns=kc4-$$
+tmp=$(mktemp -d)
+cleanup() {
+    [ -n "$srv" ] && kill "$srv" 2>/dev/null && wait "$srv" 2>/dev/null
+    ip netns del "$ns" 2>/dev/null
+    rm -rf "/etc/netns/$ns" "$tmp"
+}
+trap cleanup EXIT
+locale -a | grep -qi '^de_DE\.utf-\?8$' || localedef -i de_DE -f UTF-8 de_DE.UTF-8
+ip netns add "$ns" && ip netns exec "$ns" ip link set lo up || exit 1
+mkdir -p "/etc/netns/$ns"
+echo "127.0.0.1 localhost keno.de www.keno.de www.lotto-bayern.de updates.example www.google.de" > "/etc/netns/$ns/hosts"
+export HOME=$tmp/home
+mkdir -p "$HOME"
+openssl req -x509 -newkey rsa:2048 -nodes -days 30 -subj /CN=www.lotto-bayern.de \
+    -addext subjectAltName=DNS:www.lotto-bayern.de -keyout "$tmp/key.pem" -out "$tmp/cert.pem" 2>/dev/null &&
+    cert-sync --quiet --user "$tmp/cert.pem" >/dev/null || exit 1
+ip netns exec "$ns" /usr/bin/python3 "$here/server.py" "$tmp/cert.pem" "$tmp/key.pem" "$tmp/ready" &
+srv=$!
+until [ -e "$tmp/ready" ]; do kill -0 "$srv" 2>/dev/null || exit 1; sleep 0.1; done
+ip netns exec "$ns" env LANG=de_DE.UTF-8 MONO_IOMAP=all MONO_HELP_VIEWER=xchm PATH="$here:$PATH" \
+    xvfb-run -a -s "-screen 0 1280x1024x24" "$@"
