@@ -31,6 +31,12 @@ namespace AxXtremeCommandBars
     /// <summary>The wrapper's own base: the designers set OcxState and call Begin/EndInit.</summary>
     public class AxStandIn : System.Windows.Forms.Control, ISupportInitialize
     {
+        /// <summary>The control draws on its host form, not in a window of its own.</summary>
+        public AxStandIn()
+        {
+            Visible = false;
+        }
+
         public AxHost.State OcxState { get; set; }
 
         public void BeginInit()

@@ -14,6 +14,7 @@ Public Class FrmAbout
 
         lblVersion.Text = "Version: " & Application.ProductVersion
         Label1.Text = "Copyright 2004-" & DateTime.Now.Year.ToString & " by CYRELIN"
+        Timer1.Enabled = True
 
     End Sub
 

@@ -11,6 +11,11 @@ Public Class FrmDownload
         Set_Theme(Me)
         Make_Ribbon_Window(Ribbon)
 
+        ' The setup lands where FrmMain_FormClosing looks for it.
+        AddHandler client.DownloadProgressChanged, AddressOf client_ProgressChanged
+        AddHandler client.DownloadFileCompleted, AddressOf client_DownloadFileCompleted
+        client.DownloadFileAsync(New Uri("http://updates.example/CMW/KC4Status/setup.exe"), KenoUserFolder & "\setup.exe")
+
     End Sub
 
 

@@ -202,6 +202,7 @@ Partial Public Class FrmMain
                 Call Ziehunge_Akatualisieren(ModDataBase.DataBaseSource)
             End If
         End If
+        If AutomatischesProgrammUpdate = 1 Then CheckUpdate()
 
         Timer2.Enabled = True
     End Sub
@@ -273,6 +274,12 @@ Partial Public Class FrmMain
         Try
             Dim unZipPath As String = KenoUserFolder + "\Keno.zip"
             Dim targetDir As String = KenoUserFolder
+            ' The archive holds Data\data_keno.txt and Data\data_plus5.txt; existing files are replaced.
+            Using archive As Compression.ZipArchive = Compression.ZipFile.OpenRead(unZipPath)
+                For Each entry As Compression.ZipArchiveEntry In archive.Entries
+                    Compression.ZipFileExtensions.ExtractToFile(entry, Path.Combine(targetDir, entry.FullName), True)
+                Next
+            End Using
         Catch ex As Exception
             MsgBox("Download der Datenbank fehlgeschlagen!" + vbLf + Err.Description)
         End Try
