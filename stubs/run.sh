@@ -25,5 +25,9 @@ openssl req -x509 -newkey rsa:2048 -nodes -days 30 -subj /CN=www.lotto-bayern.de
 ip netns exec "$ns" /usr/bin/python3 "$here/server.py" "$tmp/cert.pem" "$tmp/key.pem" "$tmp/ready" &
 srv=$!
 until [ -e "$tmp/ready" ]; do kill -0 "$srv" 2>/dev/null || exit 1; sleep 0.1; done
-ip netns exec "$ns" env LANG=de_DE.UTF-8 MONO_IOMAP=all MONO_HELP_VIEWER=xchm PATH="$here:$PATH" \
+# The program's user folder (CommonApplicationData is /usr/share under Mono) is a temporary one too,
+# mounted in the namespace's own mount table, so the machine's /usr/share is left alone.
+mkdir -p /usr/share/CYRELIN "$tmp/CYRELIN"
+ip netns exec "$ns" sh -c 'mount --bind "$0" /usr/share/CYRELIN && exec "$@"' "$tmp/CYRELIN" \
+    env LANG=de_DE.UTF-8 MONO_IOMAP=all MONO_HELP_VIEWER=xchm PATH="$here:$PATH" \
     xvfb-run -a -s "-screen 0 1280x1024x24" "$@"

@@ -11,7 +11,7 @@ Public Class StartTests
                   Assert.False(String.IsNullOrEmpty(f.LastTT0.Text))
                   Assert.False(String.IsNullOrEmpty(f.TTopten0.Text))
                   Assert.Equal(70, f.Grid_Ranking.Rows.Count)
-                  Assert.Contains("Datei", f.Controls.OfType(Of MenuStrip)().Single().Items.Cast(Of ToolStripItem)().Select(Function(i) i.Text))
+                  Assert.Contains("&Datei", f.Controls.OfType(Of MenuStrip)().Single().Items.Cast(Of ToolStripItem)().Select(Function(i) i.Text))
               End Sub)
     End Sub
 

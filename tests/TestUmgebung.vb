@@ -9,7 +9,6 @@ Public Module TestUmgebung
 
     Private ReadOnly Aufträge As New Collections.Concurrent.BlockingCollection(Of Action)
     Private UiThread As Thread
-    Private Gestartet As Boolean
 
     ''' <summary>
     ''' Runs the body on the UI thread and hands back what it threw.
@@ -47,11 +46,6 @@ Public Module TestUmgebung
     ''' the first call shows it, so that its Load runs as at the start.
     ''' </summary>
     Public Function Haupt() As FrmMain
-        If Not Gestartet Then
-            ' The test run starts as a first start: no user copy of the database yet.
-            Gestartet = True
-            If Directory.Exists(KenoUserFolder) Then Directory.Delete(KenoUserFolder, True)
-        End If
         Dim f As FrmMain = KenoCheck4.My.MyProject.Forms.FrmMain
         If Not f.Visible Then
             f.Show()
