@@ -7,6 +7,11 @@ namespace CPro
 
     public class CPro : Control
     {
+        public CPro()
+        {
+            SetStyle(ControlStyles.SupportsTransparentBackColor, true);
+        }
+
         public Color BackgroundColor { get; set; }
         public int ControlWidthHeight { get; set; }
         public Color IndicatorColor { get; set; }

@@ -17,6 +17,10 @@ Partial Public Class FrmMain
     Private Sub FrmMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Text = "KenoCheck " + Application.ProductVersion + " *****DEMO VERSION*****"
         Make_Ribbon()
+        ' Must run before the options page is filled and before the three assignments below,
+        ' which use the values read from the registry. SelectedIndex throws if a stored index is
+        ' outside the item list: ColorStyle 0..4, AnzeigeReihenfolge 0..1.
+        Call Read_Registry()
         Call CreateBackstageView()
 
         Call CoStatistik.Items.Clear()
@@ -77,10 +81,6 @@ Partial Public Class FrmMain
         Panel1.Location = New System.Drawing.Point(248, 148)
         Panel2.Location = New System.Drawing.Point(248, 148)
         Panel3.Location = New System.Drawing.Point(248, 148)
-        ' Must run before the three assignments below, which use the values read from the
-        ' registry. SelectedIndex throws if a stored index is outside the item list: ColorStyle
-        ' 0..4, AnzeigeReihenfolge 0..1.
-        Call Read_Registry()
         ckMarkieren.Checked = ShowColors
         CoSortieren.SelectedIndex = AnzeigeReihenfolge
         coFarben.SelectedIndex = ColorStyle
