@@ -89,7 +89,10 @@ class Handler(BaseHTTPRequestHandler):
             body = body.encode("utf-8")
         self.send_response(status)
         self.send_header("Content-Type", ctype)
-        self.send_header("Content-Length", str(len(body)))
+        if not ctype.startswith("text/html"):
+            # Pages end with the connection (HTTP/1.0), since the program never closes their
+            # responses, and Mono frees a connection it has read to its end only then.
+            self.send_header("Content-Length", str(len(body)))
         self.end_headers()
         if self.command != "HEAD":
             self.wfile.write(body)

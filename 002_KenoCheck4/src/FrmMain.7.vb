@@ -253,7 +253,7 @@ Partial Public Class FrmMain
         End If
         TextBox1.Text = TextBox1.Text & " Plus5:"
         For x = 1 To 5
-            TextBox1.Text = TextBox1.Text & CStr(Val(PlusString(x)))
+            TextBox1.Text = TextBox1.Text & CStr(Val(Replace(PlusString(x), "dd>", "")))
         Next
         TextBox1.Text = Replace(TextBox1.Text, "dd>", "")
         TextBox1.Text = Replace(TextBox1.Text, "<", "")
@@ -304,7 +304,7 @@ Partial Public Class FrmMain
         S = Tag & vbTab & Monat & vbTab & Jahr & vbTab
         ' The five bonus digits are joined with no separator, e.g. 1, 4, 0, 9, 2 gives "14092".
         For x = 1 To 5
-            S = S & Val(PlusString(x))
+            S = S & Val(Replace(PlusString(x), "dd>", ""))
         Next
         S = Replace(S, "dd>", "")
         S = Replace(S, "<", "") & vbCrLf
