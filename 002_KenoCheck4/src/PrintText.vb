@@ -14,7 +14,7 @@ Namespace Printing
         Public Landscape As Boolean
 
         Public Sub New(sText As String)
-            Zeilen = Split(Replace(sText & "", vbCrLf, vbLf), vbLf)
+            Zeilen = Split(Replace(sText & "", vbCrLf, vbLf).TrimEnd(ControlChars.Lf), vbLf)
         End Sub
 
         ''' <summary>
@@ -36,10 +36,10 @@ Namespace Printing
         Private Sub Dokument_PrintPage(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs) Handles Dokument.PrintPage
             Dim MyFont As New Font("Arial", 10)
             Dim hBold As New Font("Arial", 12, FontStyle.Bold)
-            Dim sf As New StringFormat
             Dim Breiten As New List(Of Single)
             Dim Zelle() As String
             Dim i As Integer
+            Dim Spalte As Single
             Dim X As Single = e.MarginBounds.Left
             Dim Y As Single = e.MarginBounds.Top
             Dim lineHeight As Single = MyFont.GetHeight(e.Graphics)
@@ -53,14 +53,18 @@ Namespace Printing
                     Breiten(i) = Math.Max(Breiten(i), e.Graphics.MeasureString(Zelle(i) & " ", MyFont).Width)
                 Next
             Next
-            If Breiten.Count > 0 Then sf.SetTabStops(0, Breiten.ToArray())
 
             If ZeileNr = 0 And Title <> "" Then
                 e.Graphics.DrawString(Title, hBold, Brushes.Black, X, Y)
                 Y += hBold.GetHeight(e.Graphics) + lineHeight
             End If
             Do While ZeileNr <= UBound(Zeilen) And Y + lineHeight <= e.MarginBounds.Bottom
-                e.Graphics.DrawString(Zeilen(ZeileNr), MyFont, Brushes.Black, X, Y, sf)
+                Zelle = Split(Zeilen(ZeileNr), vbTab)
+                Spalte = X
+                For i = 0 To UBound(Zelle)
+                    e.Graphics.DrawString(Zelle(i), MyFont, Brushes.Black, Spalte, Y)
+                    If i < Breiten.Count Then Spalte += Breiten(i)
+                Next
                 Y += lineHeight
                 ZeileNr += 1
             Loop
@@ -68,7 +72,6 @@ Namespace Printing
 
             MyFont.Dispose()
             hBold.Dispose()
-            sf.Dispose()
         End Sub
     End Class
 
