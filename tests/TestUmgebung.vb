@@ -71,7 +71,7 @@ Public Module TestUmgebung
     ''' OpenKenoFile. Each draw is "d.m.yyyy", twenty numbers and the Plus 5 digits.
     ''' </summary>
     Public Sub LadeZiehungen(ziehungen As IEnumerable(Of Tuple(Of String, Integer(), String)))
-        Dim ordner = Path.Combine(Path.GetTempPath(), "kenotest")
+        Dim ordner = Path.Combine(Path.GetTempPath(), "kenotest-" & Process.GetCurrentProcess().Id)
         Directory.CreateDirectory(ordner)
         Dim keno As New Text.StringBuilder, plus As New Text.StringBuilder
         For Each z In ziehungen

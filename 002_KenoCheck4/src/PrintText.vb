@@ -18,7 +18,8 @@ Namespace Printing
         End Sub
 
         ''' <summary>
-        ''' Shows the print dialog and prints on OK; Cancel prints nothing.
+        ''' Shows the print dialog and prints on OK; Cancel prints nothing. The classic dialog does
+        ''' not open in a 64-bit process, so the newer one is asked for.
         ''' </summary>
         Public Sub PrintDialog()
             Dim Dialog As New System.Windows.Forms.PrintDialog
@@ -26,6 +27,7 @@ Namespace Printing
             Dokument.DocumentName = Title
             Dokument.DefaultPageSettings.Landscape = Landscape
             Dialog.Document = Dokument
+            Dialog.UseEXDialog = True
             If Dialog.ShowDialog() = DialogResult.OK Then Dokument.Print()
         End Sub
 
@@ -44,13 +46,13 @@ Namespace Printing
             Dim Y As Single = e.MarginBounds.Top
             Dim lineHeight As Single = MyFont.GetHeight(e.Graphics)
 
-            ' Column widths from all lines, so every page lines up alike; an empty cell still
-            ' takes its column.
+            ' Column widths from all lines, so every page lines up alike, with a gap of half a line
+            ' height; an empty cell still takes its column.
             For Each sZeile As String In Zeilen
                 Zelle = Split(sZeile, vbTab)
                 For i = 0 To UBound(Zelle) - 1
                     If Breiten.Count <= i Then Breiten.Add(0)
-                    Breiten(i) = Math.Max(Breiten(i), e.Graphics.MeasureString(Zelle(i) & " ", MyFont).Width)
+                    Breiten(i) = Math.Max(Breiten(i), e.Graphics.MeasureString(Zelle(i), MyFont).Width + lineHeight / 2)
                 Next
             Next
 
