@@ -101,12 +101,16 @@ Partial Public Class FrmMain
         Dim iSpalte As Integer
         Dim Werte(21) As Object
 
+        ' Date, the twenty numbers and Plus 5, narrow enough to fit the grid's width.
         If GridKeno.ColumnCount = 0 Then
             GridKeno.Columns.Add("Datum", "Datum")
+            GridKeno.Columns(0).Width = 75
             For k As Integer = 1 To 20
                 GridKeno.Columns.Add("Zahl" & k, k.ToString)
+                GridKeno.Columns(k).Width = 30
             Next
             GridKeno.Columns.Add("Plus5", "Plus 5")
+            GridKeno.Columns(21).Width = 60
         End If
 
         ZiehungenAnzeigeCount = iBis - iVon + 1
@@ -202,17 +206,17 @@ Partial Public Class FrmMain
     End Sub
 
     ''' <summary>
-    ''' Keeps the order for FormClosing and redraws the shown range. Before any range was shown
+    ''' Keeps the order for FormClosing and redraws the shown range. While CoVon has no entry
     ''' (FrmMain_Load sets the index before the draws are loaded) there is nothing to redraw.
     ''' </summary>
     Private Sub CoSortieren_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CoSortieren.SelectedIndexChanged
         AnzeigeReihenfolge = CoSortieren.SelectedIndex
-        If ZiehungenAnzeigeCount > 0 Then FillKenoGrid(CoVon.Text, CoBis.Text)
+        If CoVon.SelectedIndex >= 0 Then FillKenoGrid(CoVon.Text, CoBis.Text)
     End Sub
 
     Private Sub ckMarkieren_CheckedChanged(sender As Object, e As EventArgs) Handles ckMarkieren.CheckedChanged
         ShowColors = IIf(ckMarkieren.Checked, 1, 0)
-        If ZiehungenAnzeigeCount > 0 Then FillKenoGrid(CoVon.Text, CoBis.Text)
+        If CoVon.SelectedIndex >= 0 Then FillKenoGrid(CoVon.Text, CoBis.Text)
     End Sub
 
     Private Sub coFarben_KeyPress(sender As Object, e As KeyPressEventArgs) Handles coFarben.KeyPress
@@ -224,7 +228,7 @@ Partial Public Class FrmMain
     ''' </summary>
     Private Sub coFarben_SelectedIndexChanged(sender As Object, e As EventArgs) Handles coFarben.SelectedIndexChanged
         ColorStyle = coFarben.SelectedIndex
-        If ZiehungenAnzeigeCount > 0 Then FillKenoGrid(CoVon.Text, CoBis.Text)
+        If CoVon.SelectedIndex >= 0 Then FillKenoGrid(CoVon.Text, CoBis.Text)
     End Sub
 
     ''' <summary>
