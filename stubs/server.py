@@ -109,9 +109,9 @@ class Handler(BaseHTTPRequestHandler):
         if url.path == "/CMW/KC4Status/get_update.php":
             return self.answer(newest_version(), "text/plain")
         if url.path == "/CMW/KC4Status/setup.exe":
-            # The setup of the newest version: its name repeated to 64 KiB, so downloads report progress.
-            text = ("KenoCheck %s setup\n" % newest_version()).encode("ascii")
-            return self.answer((text * (65536 // len(text) + 1))[:65536], "application/octet-stream")
+            # The setup of the newest version: the stand-in that Setup/Setup.csproj builds.
+            with open(os.path.join(HERE, "Setup", "bin", "Debug", "net48", "setup.exe"), "rb") as f:
+                return self.answer(f.read(), "application/octet-stream")
         self.answer("Nicht gefunden: %s\n" % url.path, "text/plain", 404)
 
     def do_POST(self):

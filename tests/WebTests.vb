@@ -139,7 +139,17 @@ Public Class WebTests
                           Pumpen(100)
                       End While
                       Assert.True(UpdateReadyToInstall)
-                      Assert.StartsWith("KenoCheck 4.1 setup", File.ReadAllText(KenoUserFolder & "\setup.exe"))
+                      Dim setup = Path.Combine(Application.StartupPath, "..", "..", "..", "..", "stubs", "Setup", "bin", "Debug", "net48", "setup.exe")
+                      Assert.Equal(File.ReadAllBytes(setup), File.ReadAllBytes(KenoUserFolder & "\setup.exe"))
+
+                      ' Ending the program starts the setup.
+                      KlickeRibbon(f, 1001)
+                      Dim protokoll = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "setup.log")
+                      bis = Date.Now.AddSeconds(20)
+                      While Not File.Exists(protokoll) AndAlso Date.Now < bis
+                          Pumpen(100)
+                      End While
+                      Assert.True(File.Exists(protokoll))
                   Finally
                       meldungen.Stop()
                       UpdateReadyToInstall = False
