@@ -241,7 +241,18 @@ namespace AxXtremeCommandBars
         public int IconId { get; set; }
         public XTPButtonStyle Style { get; set; }
         public bool Visible { get; set; } = true;
-        public CommandBar CommandBar { get; set; }
+        CommandBar commandBar;
+
+        /// <summary>The bar that the control opens; the ribbon shows a new one at once.</summary>
+        public CommandBar CommandBar
+        {
+            get => commandBar;
+            set
+            {
+                commandBar = value;
+                owner?.RecalcLayout();
+            }
+        }
         public bool DefaultItem { get; set; }
 
         public void Execute() => owner.Raise(this);
@@ -377,10 +388,16 @@ namespace AxXtremeCommandBars
         {
             var tab = new BarControl(owner, Id, Caption, Handle);
             ((Controls) Controls).list.Add(tab);
+            owner.RecalcLayout();
             return tab;
         }
 
-        public CommandBarControl AddCommand(int Id, string Caption) => Controls.Add(XTPControlType.xtpControlButton, Id, Caption);
+        public CommandBarControl AddCommand(int Id, string Caption)
+        {
+            CommandBarControl command = Controls.Add(XTPControlType.xtpControlButton, Id, Caption);
+            owner.RecalcLayout();
+            return command;
+        }
 
         public void SetTheme(XTPVisualTheme Theme)
         {

@@ -60,8 +60,7 @@ Public Class OberflächeTests
                   Assert.Equal("1", GetSetting("KenoCheck4", "Theme", "ID"))
                   seite.Hide()
                   ' Home → Beenden ends the program rather than hiding it.
-                  KlickeRibbon(f, 1001)
-                  Assert.True(f.IsDisposed)
+                  Assert.True(SchließtDasProgramm(f, Sub() KlickeRibbon(f, 1001)))
               End Sub)
     End Sub
 
@@ -86,8 +85,7 @@ Public Class OberflächeTests
     Public Sub Schließen_legt_das_Fenster_in_den_Infobereich()
         AufUI(Sub()
                   Dim f = Haupt()
-                  f.Close()
-                  Assert.False(f.IsDisposed)
+                  Assert.False(SchließtDasProgramm(f, Sub() f.Close()))
                   Assert.False(f.Visible)
                   Rufe(f, "TrayIcon1_MouseDown", f.TrayIcon1, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
                   Assert.True(f.Visible)
@@ -95,8 +93,7 @@ Public Class OberflächeTests
                   Assert.Contains("Nächste Ziehung in " & f.lblCountDown.Text, f.TrayIcon1.Text)
                   Rufe(f, "TrayIcon1_MouseDown", f.TrayIcon1, New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0))
                   Assert.True(f.MenuTray.Visible)
-                  f.SchließenToolStripMenuItem.PerformClick()
-                  Assert.True(f.IsDisposed)
+                  Assert.True(SchließtDasProgramm(f, Sub() f.SchließenToolStripMenuItem.PerformClick()))
               End Sub)
     End Sub
 

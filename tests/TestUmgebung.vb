@@ -100,6 +100,26 @@ Public Module TestUmgebung
     End Function
 
     ''' <summary>
+    ''' Runs the action and tells whether the program then let its main window close for good. The
+    ''' close is held back afterwards, so that all tests keep the one main window of the program.
+    ''' </summary>
+    Public Function SchließtDasProgramm(f As FrmMain, aktion As Action) As Boolean
+        Dim geschlossen As Boolean = False
+        Dim halten As FormClosingEventHandler = Sub(sender, e)
+                                                    geschlossen = Not e.Cancel
+                                                    e.Cancel = True
+                                                End Sub
+        AddHandler f.FormClosing, halten
+        Try
+            aktion()
+        Finally
+            RemoveHandler f.FormClosing, halten
+            GetType(FrmMain).GetField("AppClosing", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(f, False)
+        End Try
+        Return geschlossen
+    End Function
+
+    ''' <summary>
     ''' Clicks the ribbon control with this Id the way a user does: through the menu item that
     ''' the ribbon shows for it on the form.
     ''' </summary>

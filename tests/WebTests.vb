@@ -143,7 +143,7 @@ Public Class WebTests
                       Assert.Equal(File.ReadAllBytes(setup), File.ReadAllBytes(KenoUserFolder & "\setup.exe"))
 
                       ' Ending the program starts the setup.
-                      KlickeRibbon(f, 1001)
+                      Assert.True(SchließtDasProgramm(f, Sub() KlickeRibbon(f, 1001)))
                       Dim protokoll = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "setup.log")
                       bis = Date.Now.AddSeconds(20)
                       While Not File.Exists(protokoll) AndAlso Date.Now < bis
