@@ -122,8 +122,7 @@ Public Class StatistikTests
                   Dim f = Haupt()
                   f.CoStatistik.SelectedIndex = 0
                   f.CoAnzeige.SelectedIndex = 0
-                  Rufe(f, "OpenPlusFile", Path.Combine(Application.StartupPath, "data_plus5.txt"))
-                  Rufe(f, "OpenKenoFile", Path.Combine(Application.StartupPath, "data_keno.txt"))
+                  LadeAusgeliefert()
               End Sub)
     End Sub
 

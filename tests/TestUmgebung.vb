@@ -87,6 +87,15 @@ Public Module TestUmgebung
     End Sub
 
     ''' <summary>
+    ''' Loads the shipped database again, as the main window shows it after the start.
+    ''' </summary>
+    Public Sub LadeAusgeliefert()
+        Dim f = Haupt()
+        Rufe(f, "OpenPlusFile", Path.Combine(Application.StartupPath, "data_plus5.txt"))
+        Rufe(f, "OpenKenoFile", Path.Combine(Application.StartupPath, "data_keno.txt"))
+    End Sub
+
+    ''' <summary>
     ''' Calls a private member of a form, as the form's own code does.
     ''' </summary>
     Public Function Rufe(ziel As Object, name As String, ParamArray argumente As Object()) As Object

@@ -187,11 +187,7 @@ Public Class ToolsTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        AufUI(Sub()
-                  Dim f = Haupt()
-                  Rufe(f, "OpenPlusFile", Path.Combine(Application.StartupPath, "data_plus5.txt"))
-                  Rufe(f, "OpenKenoFile", Path.Combine(Application.StartupPath, "data_keno.txt"))
-              End Sub)
+        AufUI(AddressOf LadeAusgeliefert)
     End Sub
 
 End Class

@@ -208,8 +208,7 @@ Public Class ZiehungenTests
                   f.CK701.Checked = False
                   f.CDekaden.SelectedIndex = 0
                   f.CZahlen.SelectedIndex = 4
-                  Rufe(f, "OpenPlusFile", Path.Combine(Application.StartupPath, "data_plus5.txt"))
-                  Rufe(f, "OpenKenoFile", Path.Combine(Application.StartupPath, "data_keno.txt"))
+                  LadeAusgeliefert()
               End Sub)
     End Sub
 
