@@ -32,11 +32,9 @@ Public Class ToolsTests
                                            texte.Add(CStr(m.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(m)))
                                            m.DialogResult = antwort
                                        Case "DialogForm"
-                                           ' Types the file name and clicks Öffnen, as the user does.
-                                           Dim dialog = KenoCheck4.My.MyProject.Forms.FrmTipp.cmdlg1
-                                           Dim feld = Function(name As String) GetType(FileDialog).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog)
-                                           CType(feld("fileNameComboBox"), ComboBox).Text = datei
-                                           CType(feld("openSaveButton"), Button).PerformClick()
+                                           ' The file is chosen: the dialog closes with OK and the name that was set.
+                                           KenoCheck4.My.MyProject.Forms.FrmTipp.cmdlg1.FileName = datei
+                                           m.DialogResult = DialogResult.OK
                                    End Select
                                Next
                            End Sub

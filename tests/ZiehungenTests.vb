@@ -174,12 +174,20 @@ Public Class ZiehungenTests
                   farbe1.SetValue(f, Color.FromArgb(10, 20, 30))
                   Rufe(f, "FrmMain_FormClosing", f, New FormClosingEventArgs(CloseReason.ApplicationExitCall, False))
 
-                  ' A new start reads the registry afresh (Mono keeps the keys it has opened per
-                  ' application domain).
-                  Dim neu = AppDomain.CreateDomain("Neustart", Nothing, AppDomain.CurrentDomain.SetupInformation)
-                  neu.DoCallBack(AddressOf LiesEinstellungen)
-                  Assert.Equal({1, 3, 0, Color.FromArgb(10, 20, 30).ToArgb()}, CType(neu.GetData("werte"), Integer()))
-                  AppDomain.Unload(neu)
+                  ' A new start reads what was saved. Mono holds an opened key's values in memory per
+                  ' spelling of its path, and Read_Registry spells it with a trailing backslash: the
+                  ' saved values are handed over as a new start finds them on disk.
+                  Dim gespeichert = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\CYRELIN\KENOCHECK4\Settings")
+                  Dim gelesen = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\CYRELIN\KENOCHECK4\Settings\", True)
+                  For Each name In gespeichert.GetValueNames()
+                      gelesen.SetValue(name, gespeichert.GetValue(name))
+                  Next
+                  f.CoSortieren.SelectedIndex = 0
+                  f.coFarben.SelectedIndex = 0
+                  f.ckMarkieren.Checked = True
+                  farbe1.SetValue(f, Color.Empty)
+                  Rufe(f, "Read_Registry")
+                  Assert.Equal({1, 3, 0, Color.FromArgb(10, 20, 30).ToArgb()}, {AnzeigeReihenfolge, ColorStyle, ShowColors, CType(farbe1.GetValue(f), Color).ToArgb()})
 
                   ' Benutzerdefiniert: box 0 takes UserColor1; box 1, whose colour was never chosen,
                   ' keeps the one it had.
@@ -188,14 +196,6 @@ Public Class ZiehungenTests
                   Assert.Equal(Color.FromArgb(10, 20, 30).ToArgb(), f.LastTT0.BackColor.ToArgb())
                   Assert.Equal(vorher, f.LastTT1.BackColor)
               End Sub)
-    End Sub
-
-    Private Shared Sub LiesEinstellungen()
-        Dim f As New FrmMain
-        Rufe(f, "Read_Registry")
-        Dim farbe1 = CType(f.GetType().GetField("UserColor1", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(f), Color)
-        AppDomain.CurrentDomain.SetData("werte", {ModPublicRibbon.AnzeigeReihenfolge, ModPublicRibbon.ColorStyle, ModPublicRibbon.ShowColors, farbe1.ToArgb()})
-        f.Dispose()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
