@@ -30,9 +30,10 @@ until [ -e "$tmp/ready" ]; do kill -0 "$srv" 2>/dev/null || exit 1; sleep 0.1; d
 mkdir -p /usr/share/CYRELIN "$tmp/CYRELIN"
 ip netns exec "$ns" sh -c 'mount --bind "$0" /usr/share/CYRELIN && exec "$@"' "$tmp/CYRELIN" \
     env LANG=de_DE.UTF-8 MONO_IOMAP=all MONO_HELP_VIEWER=xchm PATH="$here:$PATH" \
-    xvfb-run -a -e "$tmp/xvfb.log" -s "-screen 0 1280x1024x24" sh -c '
+    xvfb-run -a -e "$tmp/xvfb.log" -s "-screen 0 1280x1024x24 -noreset" sh -c '
         # COMMAND starts only once the X server answers a client (Mono keeps a failed first
         # connection for the whole process): up to 30 s, else its messages and a failure.
+        # -noreset: the server does not reset when that client leaves, just as COMMAND connects.
         for i in $(seq 300); do xdpyinfo >/dev/null 2>&1 && exec "$@"; sleep 0.1; done
         echo "run.sh: the X server did not answer within 30 s; its messages:" >&2
         cat "$0" >&2; exit 1' "$tmp/xvfb.log" "$@"
