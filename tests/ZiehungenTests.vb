@@ -168,10 +168,10 @@ Public Class ZiehungenTests
                   LadeZiehungen(Ziehungen(30))
                   Dim f = Haupt()
                   Dim farbe1 = f.GetType().GetField("UserColor1", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
-                  f.CoSortieren.SelectedIndex = 1
-                  f.coFarben.SelectedIndex = 3
-                  f.ckMarkieren.Checked = False
                   farbe1.SetValue(f, Color.FromArgb(10, 20, 30))
+                  f.CoSortieren.SelectedIndex = 1
+                  f.coFarben.SelectedIndex = 4
+                  f.ckMarkieren.Checked = False
                   Rufe(f, "FrmMain_FormClosing", f, New FormClosingEventArgs(CloseReason.ApplicationExitCall, False))
 
                   ' A new start reads what was saved. Mono holds an opened key's values in memory per
@@ -182,19 +182,19 @@ Public Class ZiehungenTests
                   For Each name In gespeichert.GetValueNames()
                       gelesen.SetValue(name, gespeichert.GetValue(name))
                   Next
-                  f.CoSortieren.SelectedIndex = 0
-                  f.coFarben.SelectedIndex = 0
-                  f.ckMarkieren.Checked = True
-                  farbe1.SetValue(f, Color.Empty)
-                  Rufe(f, "Read_Registry")
-                  Assert.Equal({1, 3, 0, Color.FromArgb(10, 20, 30).ToArgb()}, {AnzeigeReihenfolge, ColorStyle, ShowColors, CType(farbe1.GetValue(f), Color).ToArgb()})
 
-                  ' Benutzerdefiniert: box 0 takes UserColor1; box 1, whose colour was never chosen,
-                  ' keeps the one it had.
-                  Dim vorher = f.LastTT1.BackColor
-                  f.coFarben.SelectedIndex = 4
-                  Assert.Equal(Color.FromArgb(10, 20, 30).ToArgb(), f.LastTT0.BackColor.ToArgb())
-                  Assert.Equal(vorher, f.LastTT1.BackColor)
+                  ' The start's FrmMain_Load on a window of its own. Benutzerdefiniert: box 0 takes
+                  ' UserColor1; box 1, whose colour was never chosen, keeps the one Load gave it.
+                  Dim neu As New FrmMain()
+                  Try
+                      neu.Show()
+                      Assert.Equal({1, 4}, {neu.CoSortieren.SelectedIndex, neu.coFarben.SelectedIndex})
+                      Assert.False(neu.ckMarkieren.Checked)
+                      Assert.Equal(Color.FromArgb(10, 20, 30).ToArgb(), neu.LastTT0.BackColor.ToArgb())
+                      Assert.Equal(Color.FromArgb(199, 0, 192), neu.LastTT1.BackColor)
+                  Finally
+                      neu.Dispose()
+                  End Try
               End Sub)
     End Sub
 

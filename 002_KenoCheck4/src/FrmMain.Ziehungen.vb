@@ -225,10 +225,12 @@ Partial Public Class FrmMain
 
     ''' <summary>
     ''' GetTopTen, called by FillKenoGrid, applies the scheme to the Top Ten boxes and the grid.
+    ''' The index that FrmMain_Load sets before the draws are loaded leaves the stored scheme alone.
     ''' </summary>
     Private Sub coFarben_SelectedIndexChanged(sender As Object, e As EventArgs) Handles coFarben.SelectedIndexChanged
+        If CoVon.SelectedIndex < 0 Then Exit Sub
         ColorStyle = coFarben.SelectedIndex
-        If CoVon.SelectedIndex >= 0 Then FillKenoGrid(CoVon.Text, CoBis.Text)
+        FillKenoGrid(CoVon.Text, CoBis.Text)
     End Sub
 
     ''' <summary>
