@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Draw update, database download, program update and draw alarm against the stand-in server that
-''' stubs/run.sh starts (its draws are stubs/draws.txt, newer than the shipped database).
+''' stubs/run.sh starts (its draws are stubs/draws.txt: the shipped database's, then newer ones).
 ''' </summary>
 Public Class WebTests
 
@@ -106,6 +106,8 @@ Public Class WebTests
         AufUI(Sub()
                   Dim f = Haupt()
                   Try
+                      ' The archive of an earlier download is still there.
+                      File.WriteAllText(KenoUserFolder & "\Keno.zip", "alt")
                       File.WriteAllText(KenoDatei, "unlesbar")
                       Rufe(f, "DownloadDataBase")
                       Dim server = ServerZiehungen()
