@@ -117,6 +117,20 @@ Public Class StatistikTests
               End Sub)
     End Sub
 
+    <Fact>
+    Public Sub Endziffer_gerade_und_ungerade_zeigen_je_Zahl_ihre_Anzahl()
+        AufUI(Sub()
+                  Dim f = Zeige(12)
+                  Dim anzahl = Function(n As Integer) {Enumerable.Range(51, 20), Enumerable.Range(1, 15).Concat(Enumerable.Range(21, 5)), Enumerable.Range(1, 20)}.Count(Function(z) z.Contains(n))
+                  For Each erste In {2, 1}
+                      f.CoStatistik.SelectedIndex = 14 - erste
+                      Assert.True(f.ChartStat.Visible)
+                      Assert.Equal(Enumerable.Range(0, 35).Select(Function(k) CDbl(anzahl(erste + 2 * k))),
+                                   f.ChartStat.Series.Select(Function(s) s.Points.Single().YValues(0)))
+                  Next
+              End Sub)
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         AufUI(Sub()
                   Dim f = Haupt()

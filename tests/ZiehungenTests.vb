@@ -73,6 +73,22 @@ Public Class ZiehungenTests
     End Sub
 
     <Fact>
+    Public Sub Top_Ten_Diagramm_zeigt_die_Top_Ten_in_Rangfolge_mit_ihrer_Anzahl()
+        AufUI(Sub()
+                  Dim daten = Ziehungen(30)
+                  LadeZiehungen(daten)
+                  Dim f = Haupt()
+                  KlickeRibbon(f, 1025)
+                  Dim gezeigt = daten.Skip(10).ToList()
+                  Dim topTen = Rangfolge(gezeigt).Take(10).ToList()
+                  Assert.Equal(topTen.Select(Function(n) n.ToString()), f.ChartTopTen.Series.Select(Function(s) s.Label))
+                  Assert.Equal(topTen.Select(Function(n) CDbl(Enumerable.Count(gezeigt, Function(z) z.Item2.Contains(n)))),
+                               f.ChartTopTen.Series.Select(Function(s) s.Points.Single().YValues(0)))
+                  KlickeRibbon(f, 1024)
+              End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Bereich_folgt_CoVon_in_den_Grenzen_der_Demo()
         AufUI(Sub()
                   Dim daten = Ziehungen(60)
