@@ -96,6 +96,40 @@ Public Module TestUmgebung
     End Sub
 
     ''' <summary>
+    ''' Runs the action while a timer answers the modal windows it opens, message boxes and the
+    ''' file and colour dialogs, with antwort, or a file dialog by opening datei. Hands back the
+    ''' texts of the message boxes.
+    ''' </summary>
+    Public Function Modal(aktion As Action, Optional antwort As DialogResult = DialogResult.OK, Optional datei As String = Nothing) As List(Of String)
+        Dim texte As New List(Of String)
+        Dim t As New Windows.Forms.Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each m In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible).ToList()
+                                   Select Case m.GetType().Name
+                                       Case "MessageBoxForm"
+                                           texte.Add(CStr(m.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(m)))
+                                           m.DialogResult = antwort
+                                       Case "DialogForm"
+                                           If datei Is Nothing Then
+                                               m.DialogResult = antwort
+                                           Else
+                                               ' The file name is typed into the dialog's name box and opened.
+                                               m.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle <> ComboBoxStyle.DropDownList).Text = datei
+                                               CType(m.AcceptButton, Button).PerformClick()
+                                           End If
+                                   End Select
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            aktion()
+        Finally
+            t.Dispose()
+        End Try
+        Return texte
+    End Function
+
+    ''' <summary>
     ''' Calls a private member of a form, as the form's own code does.
     ''' </summary>
     Public Function Rufe(ziel As Object, name As String, ParamArray argumente As Object()) As Object

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' The tools of issue 7: Gewinnauskunft, Kombinationen suchen, Tipp erstellen and the help file.
 ''' Tests that load draws of their own put the shipped database back in Dispose.
@@ -16,35 +14,6 @@ Public Class ToolsTests
             Tuple.Create("1.6.2026", {7, 33}.Concat(Enumerable.Range(1, 19).Where(Function(n) n <> 7)).ToArray(), "00000"),
             Tuple.Create("2.6.2026", Enumerable.Range(41, 20).ToArray(), "12345"),
             Tuple.Create("3.6.2026", {7}.Concat(Enumerable.Range(22, 19)).ToArray(), "54321")}
-    End Function
-
-    ''' <summary>
-    ''' Runs the action while a timer answers the modal windows it opens (message boxes and the
-    ''' file dialog); hands back the texts of the message boxes.
-    ''' </summary>
-    Private Shared Function Modal(aktion As Action, Optional antwort As DialogResult = DialogResult.OK, Optional datei As String = Nothing) As List(Of String)
-        Dim texte As New List(Of String)
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               For Each m In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible).ToList()
-                                   Select Case m.GetType().Name
-                                       Case "MessageBoxForm"
-                                           texte.Add(CStr(m.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(m)))
-                                           m.DialogResult = antwort
-                                       Case "DialogForm"
-                                           ' The file is chosen: the dialog closes with OK and the name that was set.
-                                           KenoCheck4.My.MyProject.Forms.FrmTipp.cmdlg1.FileName = datei
-                                           m.DialogResult = DialogResult.OK
-                                   End Select
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            aktion()
-        Finally
-            t.Dispose()
-        End Try
-        Return texte
     End Function
 
     <Fact>
@@ -84,6 +53,30 @@ Public Class ToolsTests
                       Dim meldungen = Modal(Sub() g.btnAuswerten.PerformClick())
                       Assert.Equal({"Sie haben Ihren Tipp noch nicht vollständig eingegeben!"}, meldungen)
                       Assert.Equal("Ihr Gewinn in Keno: 6 €", g.LGewinn.Text)
+
+                      ' A pick typed with a leading zero hits once the field is left; a pick typed
+                      ' twice hits once.
+                      g.CoKenoTyp.SelectedIndex = 0
+                      g.DTPicker1.Value = New Date(2026, 6, 1)
+                      g.TZahl0.Text = "07"
+                      g.TZahl1.Text = "33"
+                      g.TZahl0.Focus()
+                      g.btnAuswerten.Focus()
+                      g.btnAuswerten.PerformClick()
+                      Assert.Equal("Ihr Gewinn in Keno: 6 €", g.LGewinn.Text)
+                      g.TZahl0.Text = "33"
+                      g.btnAuswerten.PerformClick()
+                      Assert.Equal("Ihr Gewinn in Keno: Leider kein Gewinn.", g.LGewinn.Text)
+
+                      ' On a day without a draw nothing is won, not even type 10's prize for no hit.
+                      g.DTPicker1.Value = New Date(2026, 6, 4)
+                      g.CoKenoTyp.SelectedIndex = 8
+                      For i = 0 To 9
+                          g.GroupBox1.Controls("TZahl" & i).Text = (i + 1).ToString()
+                      Next
+                      meldungen = Modal(Sub() g.btnAuswerten.PerformClick())
+                      Assert.Equal({"Für das gewählte Datum liegt keine Ziehung vor!"}, meldungen)
+                      Assert.Equal("Ihr Gewinn in Keno: Leider kein Gewinn.", g.LGewinn.Text)
                   Finally
                       g.Close()
                   End Try
@@ -136,6 +129,9 @@ Public Class ToolsTests
                       ' Add a slip, delete the second one, then start anew with one empty slip.
                       tipp.btnAdd.PerformClick()
                       Assert.Equal("Tippschein 2 von 3", tipp.LTippschein.Text)
+                      ' A cancelled open dialog loads nothing.
+                      Modal(Sub() tipp.btnOpen.PerformClick(), DialogResult.Cancel)
+                      Assert.Equal(3, tipp.CoSchein.Items.Count)
                       Modal(Sub() tipp.btnDel.PerformClick(), DialogResult.Yes)
                       Assert.Equal("Tippschein 1 von 2", tipp.LTippschein.Text)
                       tipp.CoSchein.SelectedIndex = 1

@@ -47,6 +47,20 @@ Public Class WebTests
         Return t
     End Function
 
+    ''' <summary>
+    ''' Runs the action as without a network: every request goes to a proxy that refuses it.
+    ''' Hands back the texts of the message boxes it shows.
+    ''' </summary>
+    Private Function OhneNetz(aktion As Action) As List(Of String)
+        Dim proxy = Net.WebRequest.DefaultWebProxy
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:9")
+        Try
+            Return Modal(aktion)
+        Finally
+            Net.WebRequest.DefaultWebProxy = proxy
+        End Try
+    End Function
+
     <Fact>
     Public Sub Ziehungen_aktualisieren_haengt_die_neueste_Ziehung_einmal_an()
         AufUI(Sub()
@@ -106,6 +120,9 @@ Public Class WebTests
         AufUI(Sub()
                   Dim f = Haupt()
                   Try
+                      ' Without a network the download ends in a message.
+                      Assert.StartsWith("Download der Datenbank fehlgeschlagen!", OhneNetz(Sub() Rufe(f, "DownloadDataBase")).Single())
+
                       ' The archive of an earlier download is still there.
                       File.WriteAllText(KenoUserFolder & "\Keno.zip", "alt")
                       File.WriteAllText(KenoDatei, "unlesbar")
@@ -135,6 +152,20 @@ Public Class WebTests
                       Dim about = KenoCheck4.My.MyProject.Forms.FrmAbout
                       Pumpen(2500)
                       Assert.True(about.lblDownload.Visible)
+
+                      ' Without a network the download fails, and no update is ready to install.
+                      meldungen.Stop()
+                      Dim texte = OhneNetz(Sub()
+                                               Rufe(about, "lblDownload_LinkClicked", about.lblDownload, Nothing)
+                                               Dim frist = Date.Now.AddSeconds(20)
+                                               While KenoCheck4.My.MyProject.Forms.FrmDownload.Visible AndAlso Date.Now < frist
+                                                   Pumpen(100)
+                                               End While
+                                           End Sub)
+                      Assert.StartsWith("Download des Updates fehlgeschlagen!", texte.Single())
+                      Assert.False(UpdateReadyToInstall)
+                      meldungen.Start()
+
                       Rufe(about, "lblDownload_LinkClicked", about.lblDownload, Nothing)
                       Dim bis = Date.Now.AddSeconds(20)
                       While Not UpdateReadyToInstall AndAlso Date.Now < bis
@@ -144,7 +175,10 @@ Public Class WebTests
                       Dim setup = Path.Combine(Application.StartupPath, "..", "..", "..", "..", "stubs", "Setup", "bin", "Debug", "net48", "setup.exe")
                       Assert.Equal(File.ReadAllBytes(setup), File.ReadAllBytes(KenoUserFolder & "\setup.exe"))
 
-                      ' Ending the program starts the setup.
+                      ' A close that only hides the window starts nothing; ending the program starts
+                      ' the setup, once.
+                      Assert.False(SchließtDasProgramm(f, Sub() f.Close()))
+                      f.Show()
                       Assert.True(SchließtDasProgramm(f, Sub() KlickeRibbon(f, 1001)))
                       Dim protokoll = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "setup.log")
                       bis = Date.Now.AddSeconds(20)
@@ -152,6 +186,8 @@ Public Class WebTests
                           Pumpen(100)
                       End While
                       Assert.True(File.Exists(protokoll))
+                      Pumpen(2000)
+                      Assert.Single(File.ReadAllLines(protokoll))
                   Finally
                       meldungen.Stop()
                       UpdateReadyToInstall = False
@@ -168,6 +204,15 @@ Public Class WebTests
                   Dim alarm = KenoCheck4.My.MyProject.Forms.FrmAlarm
                   Try
                       DrawDate = Date.Now.AddSeconds(122).ToString("HH:mm:ss")
+                      ' The countdown reads the draw time whatever the culture's date format.
+                      Dim kultur = Threading.Thread.CurrentThread.CurrentCulture
+                      Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+                      Try
+                          Rufe(f, "Timer2_Tick", f.Timer2, EventArgs.Empty)
+                      Finally
+                          Threading.Thread.CurrentThread.CurrentCulture = kultur
+                      End Try
+                      Assert.StartsWith("00:00:02:0", f.lblCountDown.Text)
                       Dim bis = Date.Now.AddSeconds(6)
                       While Not alarm.Visible AndAlso Date.Now < bis
                           Pumpen(100)

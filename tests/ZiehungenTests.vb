@@ -69,6 +69,13 @@ Public Class ZiehungenTests
                       Assert.Equal(Enumerable.Count(daten, Function(z) z.Item2.Contains(n)), CInt(f.Grid_Ranking.Rows(n - 1).Cells(1).Value))
                       Assert.Equal(alle.IndexOf(n) + 1, CInt(f.Grid_Ranking.Rows(n - 1).Cells(2).Value))
                   Next
+
+                  ' In two draws most numbers were never drawn; they are ranked too, the lower first.
+                  Dim wenige = Ziehungen(2)
+                  LadeZiehungen(wenige)
+                  alle = Rangfolge(wenige)
+                  Assert.Equal(Enumerable.Reverse(alle).Take(20), Boxen(f, "TBadTen", 20))
+                  Assert.Equal(Enumerable.Range(1, 70), alle.Select(Function(n) CInt(f.Grid_Ranking.Rows(n - 1).Cells(2).Value)))
               End Sub)
     End Sub
 
@@ -150,6 +157,17 @@ Public Class ZiehungenTests
                   Assert.Equal(4, farben.Count)
                   Assert.Equal(Color.FromArgb(192, 0, 192), f.LastTT0.BackColor)
                   Assert.Equal(Color.FromArgb(255, 0, 192), f.LastTT9.BackColor)
+
+                  ' Benutzerdefiniert: a click on a Top Ten box gives it the colour chosen in the
+                  ' dialog; a cancelled dialog leaves the next box as it was.
+                  f.coFarben.SelectedIndex = 4
+                  Dim klick = New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)
+                  f.ColorDialog1.Color = Color.Teal
+                  Modal(Sub() Rufe(f, "LastTT0_MouseClick", f.LastTT0, klick))
+                  Assert.Equal(Color.Teal.ToArgb(), f.LastTT0.BackColor.ToArgb())
+                  Dim vorher = f.LastTT1.BackColor
+                  Modal(Sub() Rufe(f, "LastTT1_MouseClick", f.LastTT1, klick), DialogResult.Cancel)
+                  Assert.Equal(vorher, f.LastTT1.BackColor)
 
                   f.ckMarkieren.Checked = False
                   Assert.True(f.GridKeno.Rows.Cast(Of DataGridViewRow)().All(Function(z) z.Cells.Cast(Of DataGridViewCell)().All(Function(c) c.Style.BackColor.IsEmpty)))

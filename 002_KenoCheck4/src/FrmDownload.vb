@@ -41,6 +41,14 @@ Public Class FrmDownload
 
     Private Sub client_DownloadFileCompleted(sender As Object, e As AsyncCompletedEventArgs)
         CPro1.Visible = False
+        CType(sender, WebClient).Dispose()
+
+        ' A failed download leaves no update to install.
+        If e.Error IsNot Nothing Then
+            MsgBox("Download des Updates fehlgeschlagen!" + vbLf + e.Error.Message)
+            Me.Close()
+            Exit Sub
+        End If
 
         MsgBox("Beenden Sie Kenocheck um das Update durchzuführen!")
 

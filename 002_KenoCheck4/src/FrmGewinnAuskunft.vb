@@ -104,11 +104,9 @@ Public Class FrmGewinnAuskunft
         Dim m As String
         Dim y As String
         Dim i As Integer
-        ' sDate must read day.month.year with at least three dot-separated parts, otherwise
-        ' sTemp(1) or sTemp(2) fails. The picker's DateTime reaches here through an implicit
-        ' conversion to String, so this parsing depends on the current culture producing that
-        ' format.
-        sTemp = Split(sDate, ".")
+        ' The picker's DateTime reaches here through an implicit conversion to String in the
+        ' current culture; it is read back in that culture and split as day.month.year.
+        sTemp = Split(CDate(sDate).ToString("d.M.yyyy"), ".")
 
         d = sTemp(0)
         ' Val drops leading zeros and the result is stored back as text, so a part "03" becomes
@@ -237,6 +235,11 @@ Public Class FrmGewinnAuskunft
                 Exit Sub
             End If
         Next i
+        ' Without a draw on the chosen date there is nothing to compare the tip with.
+        If TZiehung0.Text = "" Then
+            MsgBox("Für das gewählte Datum liegt keine Ziehung vor!")
+            Exit Sub
+        End If
 
 
         For i = 0 To 9
@@ -280,17 +283,18 @@ Public Class FrmGewinnAuskunft
 
 
         ' All ten pick fields are compared, including hidden ones, which the type change cleared
-        ' to "". The comparison is on Text, so "7" and "07" do not match.
+        ' to "". The comparison is on Text; CheckInput has dropped leading zeros. A drawn number
+        ' already green is not counted again for a pick typed twice.
         For i = 0 To 9
             For ii = 0 To 19
                 ' If Gewinnzahl = Ziehungszahl
-                If GroupBox1.Controls("TZahl" & i).Text = Me.Controls("tZiehung" & ii).Text Then
+                If GroupBox1.Controls("TZahl" & i).Text = Me.Controls("tZiehung" & ii).Text And Me.Controls("tZiehung" & ii).BackColor <> Color.Green Then
                     ' Gewinnzahl auf Grün
                     GroupBox1.Controls("TZahl" & i).BackColor = Color.Green
                     ' Gezogene Zahl auf Grün
                     Me.Controls("tZiehung" & ii).BackColor = Color.Green
-                    ' Every equal pair adds one hit, and this count is the Treffer passed to
-                    ' GewinnErmittlung.
+                    ' Every drawn number matched adds one hit, and this count is the Treffer
+                    ' passed to GewinnErmittlung.
                     Treffer = Treffer + 1
                 End If
             Next ii
@@ -1048,7 +1052,7 @@ Public Class FrmGewinnAuskunft
         End If
 
         ' Val reads leading digits only, so "85" gives "70" and "0" gives "1". Text in range is
-        ' returned unchanged, so "07" stays "07".
+        ' returned as its number, so "07" becomes "7" like the drawn numbers.
         If Val(sValue) > 70 Then
             CheckInput = "70"
             Exit Function
@@ -1058,7 +1062,7 @@ Public Class FrmGewinnAuskunft
             Exit Function
         End If
 
-        CheckInput = sValue
+        CheckInput = CStr(Val(sValue))
     End Function
 
     Private Sub TZahl0_TextChanged(sender As Object, e As EventArgs) Handles TZahl0.TextChanged

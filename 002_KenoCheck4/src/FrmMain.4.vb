@@ -33,9 +33,10 @@ Partial Class FrmMain
     End Sub
     Private Sub GetRanking()
         Dim i As Integer = 1
-        Dim hochsten As Integer = 0
+        Dim hochsten As Integer = -1
         Dim hochstenindex As Integer
-        ' Each pass ranks one number, 1 for the most frequent up to 70 for the least.
+        ' Each pass ranks one number, 1 for the most frequent up to 70 for the least. hochsten
+        ' starts below zero, so a number never drawn (a Nothing cell, compared as 0) is ranked too.
         For RPlatz = 1 To 70
             For Ranking = 1 To 70
                 ' A rank of 0 means the number is still unranked; a fresh Nothing cell also
@@ -49,7 +50,7 @@ Partial Class FrmMain
             Next
             ZahlenHäufigkeit(hochstenindex, 1) = i
             i += 1
-            hochsten = 0
+            hochsten = -1
         Next
         Dim restart As Integer = 1
         Dim y As Integer

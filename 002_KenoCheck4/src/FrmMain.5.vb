@@ -133,23 +133,27 @@ Partial Public Class FrmMain
         ' goes out of range.
         PBar1.Maximum = GridKeno.RowCount
         PBar1.Visible = True
-        For i = 0 To GridKeno.RowCount - 1
-            PBar1.Value = i
-            ' The text of cell 0 becomes part of the element name. It must therefore contain only
-            ' characters that are valid in an XML name, or the writer throws. An empty cell 0
-            ' yields the name "Date".
-            xtw.WriteStartElement("Date" & GridKeno.Rows(i).Cells(0).Value.ToString)
-            For k = 1 To 21
-                xtw.WriteStartElement("N" & CStr(k))
-                xtw.WriteString(GridKeno.Rows(i).Cells(k).Value.ToString)
+        Try
+            For i = 0 To GridKeno.RowCount - 1
+                PBar1.Value = i
+                ' The text of cell 0 becomes part of the element name. It must therefore contain only
+                ' characters that are valid in an XML name, or the writer throws. An empty cell 0
+                ' yields the name "Date".
+                xtw.WriteStartElement("Date" & GridKeno.Rows(i).Cells(0).Value.ToString)
+                For k = 1 To 21
+                    xtw.WriteStartElement("N" & CStr(k))
+                    xtw.WriteString(GridKeno.Rows(i).Cells(k).Value.ToString)
+                    xtw.WriteEndElement()
+                Next
                 xtw.WriteEndElement()
             Next
             xtw.WriteEndElement()
-        Next
-        xtw.WriteEndElement()
-        xtw.WriteEndDocument()
-        xtw.Close()
-        PBar1.Visible = False
+            xtw.WriteEndDocument()
+            Write_ZiehungenXML = True
+        Finally
+            xtw.Close()
+            PBar1.Visible = False
+        End Try
     End Function
 
     'Module Update
@@ -219,8 +223,9 @@ NextCycle:
 
         'create a new subKey
         Dim rkey As RegistryKey = Registry.CurrentUser.OpenSubKey("SOFTWARE", True)
-        rkey.CreateSubKey("CYRELIN\KENOCHECK4")
-        rkey.CreateSubKey("CYRELIN\KENOCHECK4\Settings")
+        rkey.CreateSubKey("CYRELIN\KENOCHECK4").Close()
+        rkey.CreateSubKey("CYRELIN\KENOCHECK4\Settings").Close()
+        rkey.Close()
         ' CreateSubKey does not fail when the keys already exist. The Settings key is reopened
         ' with write access because SetValue needs a writable key.
         rkey = Registry.CurrentUser.OpenSubKey("Software\CYRELIN\KENOCHECK4\Settings", True)
@@ -243,8 +248,8 @@ NextCycle:
         rkey.Close()
 
         ' The installer starts only after the registry values are written and closed, so the
-        ' current settings are saved before setup runs.
-        If UpdateReadyToInstall Then
+        ' current settings are saved before setup runs, and only when the program really ends.
+        If UpdateReadyToInstall And Not e.Cancel Then
             If File.Exists(KenoUserFolder + "\setup.exe") Then
                 Process.Start(KenoUserFolder + "\setup.exe")
             End If

@@ -130,9 +130,8 @@ Partial Public Class FrmMain
                 End If
             End If
         Catch
-            ' Any failure in the copy step ends up here. The handler downloads, parses both files,
-            ' checks the demo limit and then leaves Load early. CoZahl, CoMinimum and CoZiehungen
-            ' stay unfilled, and Timer2 is never started.
+            ' Any failure in the copy step ends up here. The handler downloads, parses both files
+            ' and checks the demo limit; unless that closes the form, Load goes on as after a copy.
             Call MsgBox("Datenbank Dateien im Programmverzeichnis nicht vorhanden!" +
                         "Programm kann nicht gestartet werden!" +
                         "Starten Sie das Programm neu")
@@ -145,9 +144,8 @@ Partial Public Class FrmMain
             If Me.CoVon.Items.Count > MAXDemo Then
                 MsgBox("Demodatenbank konnte nicht validiert werden! Installieren Sie das Programm ggf. neu!")
                 Me.Close()
+                Exit Sub
             End If
-
-            Exit Sub
         End Try
 
         If File.Exists(KenoUserFolderData + "\" + "data_plus5.txt") Then
@@ -213,8 +211,9 @@ Partial Public Class FrmMain
 
         ' CreateSubKey opens the key if it already exists, so repeated starts are harmless. The
         ' settings key is then reopened writable.
-        regKey.CreateSubKey("CYRELIN\KENOCHECK4")
-        regKey.CreateSubKey("CYRELIN\KENOCHECK4\Settings")
+        regKey.CreateSubKey("CYRELIN\KENOCHECK4").Close()
+        regKey.CreateSubKey("CYRELIN\KENOCHECK4\Settings").Close()
+        regKey.Close()
         regKeyKenocheck4Settings = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\CYRELIN\KENOCHECK4\Settings\", True)
 
 
@@ -252,7 +251,7 @@ Partial Public Class FrmMain
             regKeyKenocheck4Settings.Close()
 
         Catch ex As Exception
-
+            regKeyKenocheck4Settings.Close()
         End Try
 
     End Sub
@@ -266,12 +265,11 @@ Partial Public Class FrmMain
         ' Lets pending UI messages run before the blocking download below.
         System.Windows.Forms.Application.DoEvents()
 
-        ' This call is outside the Try, so a failed download throws to the caller. During Load
-        ' that lands in the catch, which downloads again.
-        My.Computer.Network.DownloadFile("https://www.lotto-bayern.de/pfe/static/gamebroker_2/de/download_files/archiv_keno.zip", KenoUserFolder + "\Keno.zip")
-
-
+        ' A failed download ends in the message below, like a failed unpacking.
         Try
+            My.Computer.Network.DownloadFile("https://www.lotto-bayern.de/pfe/static/gamebroker_2/de/download_files/archiv_keno.zip", KenoUserFolder + "\Keno.zip")
+
+
             Dim unZipPath As String = KenoUserFolder + "\Keno.zip"
             Dim targetDir As String = KenoUserFolder
             ' The archive holds Data\data_keno.txt and Data\data_plus5.txt; existing files are replaced.

@@ -214,6 +214,8 @@ Partial Public Class FrmMain
         response = request.GetResponse()
         reader = New IO.StreamReader(response.GetResponseStream())
         responseData = reader.ReadToEnd()
+        reader.Close()
+        response.Close()
         PosStart = InStr(responseData, "/h5")
         ' InStr returns 0 when the marker is missing, and the date is read from the 10 characters
         ' ending one before it, so PosStart must be at least 12 for Mid to start at position 1 or

@@ -12,7 +12,7 @@ Partial Public Class FrmMain
     ''' </summary>
     Private Sub LastTT0_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles LastTT0.MouseClick
         If coFarben.SelectedIndex = 4 Then
-            ColorDialog1.ShowDialog()
+            If ColorDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
 
             ' Black counts as no choice, so it can never be stored as a group colour.
             If ColorDialog1.Color <> Color.Black Then
@@ -25,7 +25,7 @@ Partial Public Class FrmMain
 
     Private Sub LastTT1_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles LastTT1.MouseClick
         If coFarben.SelectedIndex = 4 Then
-            ColorDialog1.ShowDialog()
+            If ColorDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
 
             If ColorDialog1.Color <> Color.Black Then
                 LastTT1.BackColor = ColorDialog1.Color
@@ -37,7 +37,7 @@ Partial Public Class FrmMain
 
     Private Sub LastTT2_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles LastTT2.MouseClick
         If coFarben.SelectedIndex = 4 Then
-            ColorDialog1.ShowDialog()
+            If ColorDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
 
             If ColorDialog1.Color <> Color.Black Then
                 LastTT2.BackColor = ColorDialog1.Color
@@ -49,7 +49,7 @@ Partial Public Class FrmMain
 
     Private Sub LastTT3_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles LastTT3.MouseClick
         If coFarben.SelectedIndex = 4 Then
-            ColorDialog1.ShowDialog()
+            If ColorDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
 
             If ColorDialog1.Color <> Color.Black Then
                 LastTT3.BackColor = ColorDialog1.Color
@@ -61,7 +61,7 @@ Partial Public Class FrmMain
 
     Private Sub LastTT4_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles LastTT4.MouseClick
         If coFarben.SelectedIndex = 4 Then
-            ColorDialog1.ShowDialog()
+            If ColorDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
 
             If ColorDialog1.Color <> Color.Black Then
                 LastTT4.BackColor = ColorDialog1.Color
@@ -73,7 +73,7 @@ Partial Public Class FrmMain
 
     Private Sub LastTT5_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles LastTT5.MouseClick
         If coFarben.SelectedIndex = 4 Then
-            ColorDialog1.ShowDialog()
+            If ColorDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
 
             If ColorDialog1.Color <> Color.Black Then
                 LastTT5.BackColor = ColorDialog1.Color
@@ -85,7 +85,7 @@ Partial Public Class FrmMain
 
     Private Sub LastTT6_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles LastTT6.MouseClick
         If coFarben.SelectedIndex = 4 Then
-            ColorDialog1.ShowDialog()
+            If ColorDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
 
             If ColorDialog1.Color <> Color.Black Then
                 LastTT6.BackColor = ColorDialog1.Color
@@ -97,7 +97,7 @@ Partial Public Class FrmMain
 
     Private Sub LastTT7_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles LastTT7.MouseClick
         If coFarben.SelectedIndex = 4 Then
-            ColorDialog1.ShowDialog()
+            If ColorDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
 
             If ColorDialog1.Color <> Color.Black Then
                 LastTT7.BackColor = ColorDialog1.Color
@@ -109,7 +109,7 @@ Partial Public Class FrmMain
 
     Private Sub LastTT8_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles LastTT8.MouseClick
         If coFarben.SelectedIndex = 4 Then
-            ColorDialog1.ShowDialog()
+            If ColorDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
 
             If ColorDialog1.Color <> Color.Black Then
                 LastTT8.BackColor = ColorDialog1.Color
@@ -121,7 +121,7 @@ Partial Public Class FrmMain
 
     Private Sub LastTT9_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles LastTT9.MouseClick
         If coFarben.SelectedIndex = 4 Then
-            ColorDialog1.ShowDialog()
+            If ColorDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
 
             If ColorDialog1.Color <> Color.Black Then
                 LastTT9.BackColor = ColorDialog1.Color
@@ -142,6 +142,11 @@ Partial Public Class FrmMain
         Timer1.Enabled = False
     End Sub
 
+    ''' <summary>
+    ''' Seconds to the draw at the last tick.
+    ''' </summary>
+    Private LetzteRestzeit As Double
+
     Private Sub Timer2_Tick(sender As Object, e As System.EventArgs) Handles Timer2.Tick
 
         Dim dtmNow As Date
@@ -157,9 +162,8 @@ Partial Public Class FrmMain
             Dim dtmNext As Date
             Dim LngInh As Long
 
-            ' Builds today's date in day.month.year form and appends DrawDate; the string is
-            ' converted to a Date using the current culture.
-            dtmNext = Now.Day.ToString + "." + Now.Month.ToString + "." + Now.Year.ToString + " " + DrawDate
+            ' Today at the draw time DrawDate (HH:MM:SS), whatever the culture's date format.
+            dtmNext = Today.Add(TimeSpan.Parse(DrawDate))
 
             ' Once today's draw time has passed, the countdown targets the same time tomorrow, so
             ' timeDiff is never negative.
@@ -176,10 +180,9 @@ Partial Public Class FrmMain
             lblCountDown.Text = sVal
             TrayIcon1.Text = "Kenocheck 3" & Chr(10) & "Nächste Ziehung in " & sVal
 
-            ' This only fires on a tick that lands exactly on 2 minutes 0 seconds before the draw.
-            ' If no tick falls within that second, neither the alarm nor the auto update starts
-            ' for this draw.
-            If timeDiff.Days = 0 And timeDiff.Hours = 0 And timeDiff.Minutes = 2 And timeDiff.Seconds = 0 Then
+            ' This fires on the first tick at or after 2 minutes 0 seconds before the draw, so a
+            ' late tick does not skip the alarm and the auto update for this draw.
+            If timeDiff.TotalSeconds <= 120 And LetzteRestzeit > 120 Then
                 With Screen.PrimaryScreen
                     ' The height difference between the screen and its working area is the bottom
                     ' band reserved outside the working area. It is used to keep the alarm above
@@ -208,6 +211,7 @@ Partial Public Class FrmMain
                 ' The results refresh is scheduled whether or not the alarm message is enabled.
                 tmrAutoUpdate.Enabled = True
             End If
+            LetzteRestzeit = timeDiff.TotalSeconds
 
         End If
 

@@ -100,7 +100,7 @@ Public Class FrmTipp
         sf = New StringFormat()
         ' Nothing is drawn or positioned before Shown sets Loadfinished, so box positions are all
         ' zero until then.
-        If Loadfinished = False Then Exit Sub
+        If Loadfinished = False Then fnt.Dispose() : MyBrush.Dispose() : MyBrush1.Dispose() : MyBrushFont.Dispose() : sf.Dispose() : Exit Sub
 
         ' Drawing through CreateGraphics is not kept by the control, so every repaint event and
         ' the timer call Paint_Tipp again.
@@ -156,6 +156,7 @@ Public Class FrmTipp
         Next
         'Scheinchen anstupsen
         PicSchein.Refresh()
+        g.Dispose()
         g = PicSchein.CreateGraphics()
         xindex2 = 5
         ' Left edge of the red frame for each play field on the slip image, about 75 px apart.
@@ -177,6 +178,7 @@ Public Class FrmTipp
         MyBrush.Dispose()
         MyBrush1.Dispose()
         MyBrushFont.Dispose()
+        sf.Dispose()
         g.Dispose()
     End Sub
 
@@ -190,7 +192,7 @@ Public Class FrmTipp
         'Lesen
         cmdlg1.Title = "Tippschein öffnen..."
         cmdlg1.Filter = "KenoCheck 3 Tipp|*.KC3"
-        cmdlg1.ShowDialog()
+        If cmdlg1.ShowDialog() <> DialogResult.OK Then Exit Sub
         If cmdlg1.FileName <> "" Then
             ' Only a successful read resets TippChanged and shows the new path.
             If (Read_Tipp_DB_XML(cmdlg1.FileName) = True) Then
@@ -636,8 +638,9 @@ Start:
         Y += lineHeight
 
         ' Column 6 is scanned as well, and the text is reset only after a field has been printed.
+        ' Row 70 holds the field's Keno type (list index, type minus 2), not a number.
         For iColor = 0 To 6
-            For itest = 0 To 70
+            For itest = 0 To 69
                 If TippsArr(itest, iColor, Val(CoSchein.Text) - 1) = "1" Then stext = stext & itest + 1 & ","
             Next
             If Len(stext) > 0 Then
@@ -646,7 +649,7 @@ Start:
                  Brushes.Black, X, Y)
                 Y += lineHeight
                 'Kopfzeile 2
-                e.Graphics.DrawString("Kenotyp " & CoTyp.Text & "   Mein Tipp: " & stext, MyFont, _
+                e.Graphics.DrawString("Kenotyp " & Val(TippsArr(70, iColor, Val(CoSchein.Text) - 1)) + 2 & "   Mein Tipp: " & stext, MyFont, _
                  Brushes.Black, X, Y)
                 Y += lineHeight
                 stext = ""

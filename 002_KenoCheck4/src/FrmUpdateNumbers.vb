@@ -50,6 +50,8 @@ Public Class FrmUpdateNumbers
         Reader = New StreamReader(Response.GetResponseStream())
         ' Read the response into a String.
         Data = Reader.ReadToEnd()
+        Reader.Close()
+        Response.Close()
 
         pos = InStr(Data, "/h5")
         If Data Like "*Keine Ziehung*" Then
@@ -120,11 +122,11 @@ Public Class FrmUpdateNumbers
         Dim i As Integer
         Dim iDays As Integer
 
-        dSDate = DateTime.Parse(LastDate)
+        dSDate = DateTime.ParseExact(LastDate, "d.M.yyyy", Nothing)
         iDays = DateDiff(DateInterval.Day, dSDate, DateTime.Now)
         dSDate = dSDate.AddDays(1)
         For i = 1 To iDays
-            UpdateNumbers(dSDate.ToString)
+            UpdateNumbers(dSDate.ToString("dd.MM.yyyy"))
             dSDate = dSDate.AddDays(1)
             TextBox1.Refresh()
             Threading.Thread.Sleep(250)

@@ -60,6 +60,7 @@ Module ModDataBase
         writer.WriteEndElement()
         writer.WriteEndDocument()
         writer.Close()
+        Write_DBXML = True
 
     End Function
 
@@ -94,35 +95,38 @@ Module ModDataBase
         xmlread.XmlResolver = Nothing
 
         ReDim TippsArr(71, 6, 1)
-        Do While (xmlread.Read())
-            Select Case xmlread.NodeType
-                Case XmlNodeType.Element
-                    If xmlread.Name Like "Sheet*" Then
-                        Sheetnumber = Val(Mid(xmlread.Name, 6, Len(xmlread.Name) - 5))
-                        Shet_lenCNT = Shet_lenCNT + 1
-                        ReDim Preserve TippsArr(71, 6, Shet_lenCNT)
-                    End If
+        Try
+            Do While (xmlread.Read())
+                Select Case xmlread.NodeType
+                    Case XmlNodeType.Element
+                        If xmlread.Name Like "Sheet*" Then
+                            Sheetnumber = Val(Mid(xmlread.Name, 6, Len(xmlread.Name) - 5))
+                            Shet_lenCNT = Shet_lenCNT + 1
+                            ReDim Preserve TippsArr(71, 6, Shet_lenCNT)
+                        End If
 
-                    If xmlread.Name Like "Field*" Then
-                        Fieldnumber = Val(Mid(xmlread.Name, 6, Len(xmlread.Name) - 5))
-                    End If
+                        If xmlread.Name Like "Field*" Then
+                            Fieldnumber = Val(Mid(xmlread.Name, 6, Len(xmlread.Name) - 5))
+                        End If
 
-                    If xmlread.Name Like "N*" Then
-                        numbernumber = Val(Mid(xmlread.Name, 2, Len(xmlread.Name) - 1))
-                    End If
+                        If xmlread.Name Like "N*" Then
+                            numbernumber = Val(Mid(xmlread.Name, 2, Len(xmlread.Name) - 1))
+                        End If
 
-                Case XmlNodeType.Text
-                    TippsArr(numbernumber, Fieldnumber - 1, Sheetnumber - 1) = xmlread.Value
+                    Case XmlNodeType.Text
+                        TippsArr(numbernumber, Fieldnumber - 1, Sheetnumber - 1) = xmlread.Value
 
-                Case XmlNodeType.EndElement
-            End Select
-        Loop
-        xmlread.Close()
+                    Case XmlNodeType.EndElement
+                End Select
+            Loop
+        Finally
+            xmlread.Close()
+        End Try
         RECHNEN = True
         Read_Tipp_DB_XML = RECHNEN
     End Function
 
-    Public Function Read_Tipp_DB(Filename As String, arr As Object) As Boolean
+    Public Function Read_Tipp_DB(Filename As String, ByRef arr As Object) As Boolean
 
         Dim PrimaryKey As FileStream
         Read_Tipp_DB = False

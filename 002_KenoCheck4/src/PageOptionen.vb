@@ -125,8 +125,9 @@ Public Class PageOptionen
         Dim regKey As RegistryKey
 
         regKey = Registry.CurrentUser.OpenSubKey("SOFTWARE", True)
-        regKey.CreateSubKey("CYRELIN\KENOCHECK4")
-        regKey.CreateSubKey("CYRELIN\KENOCHECK4\Settings")
+        regKey.CreateSubKey("CYRELIN\KENOCHECK4").Close()
+        regKey.CreateSubKey("CYRELIN\KENOCHECK4\Settings").Close()
+        regKey.Close()
 
         regKey = Registry.CurrentUser.OpenSubKey("Software\CYRELIN\KENOCHECK4\Settings", True)
 
