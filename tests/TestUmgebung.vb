@@ -66,6 +66,16 @@ Public Module TestUmgebung
     End Sub
 
     ''' <summary>
+    ''' Lets the message loop run until the condition holds, for at most this many seconds.
+    ''' </summary>
+    Public Sub PumpenBis(bedingung As Func(Of Boolean), sekunden As Integer)
+        Dim bis = Date.Now.AddSeconds(sekunden)
+        While Not bedingung() AndAlso Date.Now < bis
+            Pumpen(100)
+        End While
+    End Sub
+
+    ''' <summary>
     ''' Writes draws (oldest first, in the program's file format) to files of their own and loads
     ''' them into the main window the way the program does after an update: OpenPlusFile, then
     ''' OpenKenoFile. Each draw is "d.m.yyyy", twenty numbers and the Plus 5 digits.

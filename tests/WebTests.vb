@@ -157,20 +157,14 @@ Public Class WebTests
                       meldungen.Stop()
                       Dim texte = OhneNetz(Sub()
                                                Rufe(about, "lblDownload_LinkClicked", about.lblDownload, Nothing)
-                                               Dim frist = Date.Now.AddSeconds(20)
-                                               While KenoCheck4.My.MyProject.Forms.FrmDownload.Visible AndAlso Date.Now < frist
-                                                   Pumpen(100)
-                                               End While
+                                               PumpenBis(Function() Not KenoCheck4.My.MyProject.Forms.FrmDownload.Visible, 20)
                                            End Sub)
                       Assert.StartsWith("Download des Updates fehlgeschlagen!", texte.Single())
                       Assert.False(UpdateReadyToInstall)
                       meldungen.Start()
 
                       Rufe(about, "lblDownload_LinkClicked", about.lblDownload, Nothing)
-                      Dim bis = Date.Now.AddSeconds(20)
-                      While Not UpdateReadyToInstall AndAlso Date.Now < bis
-                          Pumpen(100)
-                      End While
+                      PumpenBis(Function() UpdateReadyToInstall, 20)
                       Assert.True(UpdateReadyToInstall)
                       Dim setup = Path.Combine(Application.StartupPath, "..", "..", "..", "..", "stubs", "Setup", "bin", "Debug", "net48", "setup.exe")
                       Assert.Equal(File.ReadAllBytes(setup), File.ReadAllBytes(KenoUserFolder & "\setup.exe"))
@@ -181,10 +175,7 @@ Public Class WebTests
                       f.Show()
                       Assert.True(SchließtDasProgramm(f, Sub() KlickeRibbon(f, 1001)))
                       Dim protokoll = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "setup.log")
-                      bis = Date.Now.AddSeconds(20)
-                      While Not File.Exists(protokoll) AndAlso Date.Now < bis
-                          Pumpen(100)
-                      End While
+                      PumpenBis(Function() File.Exists(protokoll), 20)
                       Assert.True(File.Exists(protokoll))
                       Pumpen(2000)
                       Assert.Single(File.ReadAllLines(protokoll))
@@ -213,10 +204,7 @@ Public Class WebTests
                           Threading.Thread.CurrentThread.CurrentCulture = kultur
                       End Try
                       Assert.StartsWith("00:00:02:0", f.lblCountDown.Text)
-                      Dim bis = Date.Now.AddSeconds(6)
-                      While Not alarm.Visible AndAlso Date.Now < bis
-                          Pumpen(100)
-                      End While
+                      PumpenBis(Function() alarm.Visible, 6)
                       Pumpen(2000)
                       Assert.True(alarm.Visible)
                       Assert.Equal(Screen.PrimaryScreen.Bounds.Width - alarm.Width, alarm.Left)

@@ -248,9 +248,9 @@ Partial Public Class FrmMain
             UserColor9 = System.Drawing.Color.FromArgb(regKeyKenocheck4Settings.GetValue("UC9", UserColor9))
             UserColor10 = System.Drawing.Color.FromArgb(regKeyKenocheck4Settings.GetValue("UC10", UserColor10))
 
-            regKeyKenocheck4Settings.Close()
-
         Catch ex As Exception
+
+        Finally
             regKeyKenocheck4Settings.Close()
         End Try
 

@@ -92,15 +92,16 @@ Public Class FrmTipp
         Dim myPen As Pen
         Dim sf As StringFormat
 
+        ' Nothing is drawn or positioned before Shown sets Loadfinished, so box positions are all
+        ' zero until then.
+        If Loadfinished = False Then Exit Sub
+
         fnt = New Font("Arial", 12)
         stringdraw = "1"
         MyBrush = New SolidBrush(Color.Gray)
         MyBrush1 = New SolidBrush(Color.Red)
         MyBrushFont = New SolidBrush(Color.Black)
         sf = New StringFormat()
-        ' Nothing is drawn or positioned before Shown sets Loadfinished, so box positions are all
-        ' zero until then.
-        If Loadfinished = False Then fnt.Dispose() : MyBrush.Dispose() : MyBrush1.Dispose() : MyBrushFont.Dispose() : sf.Dispose() : Exit Sub
 
         ' Drawing through CreateGraphics is not kept by the control, so every repaint event and
         ' the timer call Paint_Tipp again.
