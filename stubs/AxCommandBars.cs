@@ -1,5 +1,5 @@
 // Stand-in for the ribbon/command-bar ActiveX control and its aximp wrapper (AxXtremeCommandBars),
-// with the control's objects behind the interfaces of 001_XtremeCommandBars. The renderer is not
+// with the control's objects behind the interfaces of XtremeCommandBars. The renderer is not
 // rebuilt: it draws with plain WinForms on the host form. Tabs become top-level items of a
 // MenuStrip, group buttons their sub-items, the system button an item with its command bar's
 // entries; a click raises Execute with that control. The status bar is a StatusStrip with one label
