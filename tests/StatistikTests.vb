@@ -1,5 +1,5 @@
 ''' <summary>
-''' The Statistik view (issue 5) on three draws, oldest first: 51–70 (1.3.2026), 1–15 and 21–25
+''' The Statistik view on three draws, oldest first: 51–70 (1.3.2026), 1–15 and 21–25
 ''' (2.3.2026), 1–20 (3.3.2026, the newest), so that every count can be made by hand. Dispose puts
 ''' the shipped database and the first statistic back for the tests that follow.
 ''' </summary>

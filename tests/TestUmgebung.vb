@@ -125,7 +125,7 @@ Public Module TestUmgebung
                                            Else
                                                ' The file name is typed into the dialog's name box and opened.
                                                m.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle <> ComboBoxStyle.DropDownList).Text = datei
-                                               CType(m.AcceptButton, Button).PerformClick()
+                                               m.AcceptButton.PerformClick()
                                            End If
                                    End Select
                                Next

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The tools of issue 7: Gewinnauskunft, Kombinationen suchen, Tipp erstellen and the help file.
+''' The tools: Gewinnauskunft, Kombinationen suchen, Tipp erstellen and the help file.
 ''' Tests that load draws of their own put the shipped database back in Dispose.
 ''' </summary>
 Public Class ToolsTests

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The draw database and the main views (issue 4): loading, range, display, Dekaden, saved
+''' The draw database and the main views: loading, range, display, Dekaden, saved
 ''' choices. Each test loads draws of its own; Dispose puts the shipped database and the default
 ''' choices back for the tests that follow.
 ''' </summary>
