@@ -9,7 +9,7 @@ namespace XtremeCommandBars
     /// through IDispatch by DispId and the member order here carries no meaning. The Guid and each
     /// DispId must match the registered type library.
     /// </summary>
-    [TypeLibType((short) 0x1000), Guid("C0DE1860-5C60-475B-A774-4B22FAC0B9EC"), ComImport, InterfaceType((short) 2)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable), Guid("C0DE1860-5C60-475B-A774-4B22FAC0B9EC"), ComImport, InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface ICommandBarCheckBox
     {
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x10)]

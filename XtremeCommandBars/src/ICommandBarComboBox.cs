@@ -9,7 +9,7 @@ namespace XtremeCommandBars
     /// ICommandBarControl. DispIds are looked up per interface, so the combo-only members starting
     /// at 0x33 do not clash with the same numbers used elsewhere.
     /// </summary>
-    [TypeLibType((short) 0x1000), Guid("C0DE1860-1A6F-478C-8C8D-38C067A2BC1F"), ComImport, InterfaceType((short) 2)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable), Guid("C0DE1860-1A6F-478C-8C8D-38C067A2BC1F"), ComImport, InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface ICommandBarComboBox
     {
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x10)]

@@ -8,7 +8,7 @@ namespace XtremeCommandBars
     /// Base control dispatch interface. Every control interface in this set repeats these members
     /// with the same DispIds, so a number changed here must be changed in all of them.
     /// </summary>
-    [TypeLibType((short) 0x1000), Guid("C0DE1860-9E07-4079-924A-4CB1C11FC700"), ComImport, InterfaceType((short) 2)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable), Guid("C0DE1860-9E07-4079-924A-4CB1C11FC700"), ComImport, InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface ICommandBarControl
     {
         /// <summary>

@@ -8,7 +8,7 @@ namespace XtremeCommandBars
     /// The attributes are listed in a different order from the other control interfaces, but they
     /// have the same meaning: IDispatch-only, dispatchable, and bound by this Guid.
     /// </summary>
-    [Guid("C0DE1860-CB1F-40FD-B073-4BC151A5205F"), InterfaceType((short) 2), ComImport, TypeLibType((short) 0x1000)]
+    [Guid("C0DE1860-CB1F-40FD-B073-4BC151A5205F"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch), ComImport, TypeLibType(TypeLibTypeFlags.FDispatchable)]
     public interface ICommandBarControlCustom
     {
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x10)]

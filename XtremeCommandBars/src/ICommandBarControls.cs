@@ -10,11 +10,11 @@ namespace XtremeCommandBars
     /// Deriving from IEnumerable lets foreach walk the collection. Calls are still dispatched by
     /// DispId.
     /// </summary>
-    [Guid("C0DE1860-27BF-4CB1-9ABF-1788D9835223"), InterfaceType((short) 2), ComImport, TypeLibType((short) 0x1000)]
+    [Guid("C0DE1860-27BF-4CB1-9ABF-1788D9835223"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch), ComImport, TypeLibType(TypeLibTypeFlags.FDispatchable)]
     public interface ICommandBarControls : IEnumerable
     {
         [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
-        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(-4), TypeLibFunc((short) 1)]
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(-4), TypeLibFunc(TypeLibFuncFlags.FRestricted)]
         new IEnumerator GetEnumerator();
         /// <summary>
         /// Type is sent as the underlying integer of XTPControlType. Before and Temporary are

@@ -8,7 +8,7 @@ namespace XtremeCommandBars
     /// Dispatch interface for edit fields. It holds only the shared control members, with the same
     /// DispIds as ICommandBarControl.
     /// </summary>
-    [TypeLibType((short) 0x1000), Guid("C0DE1860-7A03-46D9-B095-9FB1F825530D"), ComImport, InterfaceType((short) 2)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable), Guid("C0DE1860-7A03-46D9-B095-9FB1F825530D"), ComImport, InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface ICommandBarEdit
     {
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x10)]

@@ -8,7 +8,7 @@ namespace XtremeCommandBars
     /// Dispatch interface for galleries. The shared members keep the ICommandBarControl DispIds,
     /// and the gallery-only members use 0x3b and 0x3d.
     /// </summary>
-    [Guid("C0DE1860-55CC-4D4C-A6CF-260F62044127"), InterfaceType((short) 2), TypeLibType((short) 0x1000), ComImport]
+    [Guid("C0DE1860-55CC-4D4C-A6CF-260F62044127"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch), TypeLibType(TypeLibTypeFlags.FDispatchable), ComImport]
     public interface ICommandBarGallery
     {
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x10)]

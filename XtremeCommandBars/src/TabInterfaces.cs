@@ -9,7 +9,7 @@ namespace XtremeCommandBars
     /// Dispatch interface of the tab tool bar. It holds the members that TabToolBarClass already
     /// declares, with the same DispIds.
     /// </summary>
-    [TypeLibType((short) 0x1000), Guid("01658FB3-5361-420B-B81B-3D4F1D1214CE"), ComImport, InterfaceType((short) 2)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable), Guid("01658FB3-5361-420B-B81B-3D4F1D1214CE"), ComImport, InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface ITabToolBar : IEnumerable
     {
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(8)]
@@ -54,7 +54,7 @@ namespace XtremeCommandBars
     /// <summary>
     /// Event interface of the tab tool bar; the class raises no event that this set declares.
     /// </summary>
-    [ComVisible(false), TypeLibType((short) 0x10)]
+    [ComVisible(false), TypeLibType(TypeLibTypeFlags.FHidden)]
     public interface ITabToolBarEvents_Event
     {
     }
@@ -62,7 +62,7 @@ namespace XtremeCommandBars
     /// <summary>
     /// Dispatch interface of the tab workspace, with the members that TabWorkspaceClass declares.
     /// </summary>
-    [TypeLibType((short) 0x1000), Guid("F80B4B77-ACAB-48E3-AFEB-CC691E72390D"), ComImport, InterfaceType((short) 2)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable), Guid("F80B4B77-ACAB-48E3-AFEB-CC691E72390D"), ComImport, InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface ITabWorkspace : IEnumerable
     {
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(5)]
@@ -100,7 +100,7 @@ namespace XtremeCommandBars
     /// <summary>
     /// Event interface of the tab workspace; the class raises no event that this set declares.
     /// </summary>
-    [ComVisible(false), TypeLibType((short) 0x10)]
+    [ComVisible(false), TypeLibType(TypeLibTypeFlags.FHidden)]
     public interface ITabWorkspaceEvents_Event
     {
     }
@@ -109,7 +109,7 @@ namespace XtremeCommandBars
     /// Dispatch interface of the tool tip context, with the members that ToolTipContextClass
     /// declares.
     /// </summary>
-    [TypeLibType((short) 0x1000), Guid("6B7CD24D-3C12-48EE-98E7-F304E8D2BEA6"), ComImport, InterfaceType((short) 2)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable), Guid("6B7CD24D-3C12-48EE-98E7-F304E8D2BEA6"), ComImport, InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface IToolTipContext
     {
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(2)]
@@ -130,7 +130,7 @@ namespace XtremeCommandBars
     /// <summary>
     /// One tab of a tab tool bar or workspace; the files only pass it along.
     /// </summary>
-    [TypeLibType((short) 0x1000), Guid("45278AB8-4C40-4090-B3C7-F982C065190F"), ComImport, InterfaceType((short) 2)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable), Guid("45278AB8-4C40-4090-B3C7-F982C065190F"), ComImport, InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface TabControlItem
     {
     }
