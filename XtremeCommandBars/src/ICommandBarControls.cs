@@ -1,10 +1,8 @@
 namespace XtremeCommandBars
 {
-    using System;
     using System.Collections;
     using System.Runtime.CompilerServices;
     using System.Runtime.InteropServices;
-    using System.Runtime.InteropServices.CustomMarshalers;
 
     /// <summary>
     /// Deriving from IEnumerable lets foreach walk the collection. Calls are still dispatched by

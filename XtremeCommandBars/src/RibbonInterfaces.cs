@@ -1,6 +1,5 @@
 namespace XtremeCommandBars
 {
-    using System;
     using System.Runtime.InteropServices;
 
     /// <summary>
