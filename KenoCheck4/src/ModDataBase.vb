@@ -65,33 +65,29 @@ Module ModDataBase
     End Function
 
     Public Function Write_DB(Filename As String, arr As Object) As Boolean
-        Dim PrimaryKey As FileStream = Nothing
+        Dim fs As FileStream = Nothing
         Write_DB = False
         Try
-            PrimaryKey = New FileStream(Filename, FileMode.Create, FileAccess.Write)
+            fs = New FileStream(Filename, FileMode.Create, FileAccess.Write)
             Dim bin As New BinaryFormatter
-            bin.Serialize(PrimaryKey, arr)
+            bin.Serialize(fs, arr)
             Write_DB = True
         Catch x As Exception
         Finally
-            If Not IsNothing(PrimaryKey) Then
-                PrimaryKey.Close()
+            If Not IsNothing(fs) Then
+                fs.Close()
             End If
         End Try
     End Function
 
     Public Function Read_Tipp_DB_XML(Filename As String) As Boolean
         Dim xmlread As New XmlTextReader(Filename)
-        Dim RECHNEN As Boolean
 
-        Dim i As Integer
         Dim Shet_lenCNT As Integer
         Dim Sheetnumber As Integer
         Dim Fieldnumber As Integer
         Dim numbernumber As Integer
-        Dim tmpstr As String
 
-        RECHNEN = False
         xmlread.XmlResolver = Nothing
 
         ReDim TippsArr(71, 6, 1)
@@ -122,28 +118,26 @@ Module ModDataBase
         Finally
             xmlread.Close()
         End Try
-        RECHNEN = True
-        Read_Tipp_DB_XML = RECHNEN
+        Read_Tipp_DB_XML = True
     End Function
 
     Public Function Read_Tipp_DB(Filename As String, ByRef arr As Object) As Boolean
 
-        Dim PrimaryKey As FileStream
+        Dim fs As FileStream
         Read_Tipp_DB = False
 
         If File.Exists(Filename) Then
-            PrimaryKey = Nothing
-            Dim strarr() As String = Nothing
+            fs = Nothing
             Try
-                PrimaryKey = New FileStream(Filename, FileMode.Open, FileAccess.Read)
+                fs = New FileStream(Filename, FileMode.Open, FileAccess.Read)
                 Dim bin As New BinaryFormatter
-                arr = bin.Deserialize(PrimaryKey)
+                arr = bin.Deserialize(fs)
                 Read_Tipp_DB = True
             Catch x As Exception
 
             Finally
-                If Not IsNothing(PrimaryKey) Then
-                    PrimaryKey.Close()
+                If Not IsNothing(fs) Then
+                    fs.Close()
                 End If
             End Try
         End If
