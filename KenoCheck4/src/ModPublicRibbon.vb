@@ -1,6 +1,5 @@
 Imports System.Drawing
 Imports XtremeCommandBars
-Imports System.Windows
 Imports System.Windows.Forms
 
 

@@ -1,7 +1,3 @@
-Imports System.Data.OleDb
-Imports System.Net.WebClient
-Imports CPro
-
 Module ModUpdate
 
     ''' <summary>
@@ -13,13 +9,13 @@ Module ModUpdate
 
         On Error GoTo HErr
 
-        Dim sUrl As Object
+        Dim sUrl As String
 
 
         Dim objHTTPRequest As Object
         sUrl = "http://updates.example/CMW/KC4Status/get_update.php?"
         sUrl &= "Version="
-        sUrl &= Application.ProductVersion.ToString
+        sUrl &= Application.ProductVersion
         ' Umlauts and ß in the URL are spelled out as two plain letters each.
         sUrl = ConvertGermanLetters(sUrl)
 
