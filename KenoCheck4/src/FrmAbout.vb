@@ -23,7 +23,7 @@ Public Class FrmAbout
         Dim sVersion As String
         sVersion = Get_Update()
 
-        If IsNewVersion(Application.ProductVersion.ToString, sVersion) = True Then
+        If IsNewVersion(Application.ProductVersion, sVersion) = True Then
 
             lblUpdates.Text = "Neue Version vorhanden! (" & sVersion & ")"
             CPro1.Visible = False

@@ -27,13 +27,13 @@ Public Class FrmDownload
         Dim mBytesIn As Double
         Dim mTotalBytes As Double
 
-        mBytesIn = Double.Parse(e.BytesReceived.ToString())
-        mTotalBytes = Double.Parse(e.TotalBytesToReceive.ToString())
+        mBytesIn = e.BytesReceived
+        mTotalBytes = e.TotalBytesToReceive
 
         ' Example: 512 of 2048 bytes gives 25.
         Dim aktProzent = (mBytesIn / mTotalBytes) * 100
 
-        ProgressBar1.Value = Integer.Parse(Math.Truncate(aktProzent).ToString())
+        ProgressBar1.Value = CInt(Math.Truncate(aktProzent))
 
         lblBytes.Text = e.BytesReceived.ToString() & " / " & e.TotalBytesToReceive.ToString() & " Bytes"
 
