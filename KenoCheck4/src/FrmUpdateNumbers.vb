@@ -105,7 +105,6 @@ Public Class FrmUpdateNumbers
         TempStr = Replace(TempStr, "<", "") & vbCrLf
         My.Computer.FileSystem.WriteAllText(KenoUserFolderData & "\data_keno.txt", TempStr, True)
 
-        TempStr = ""
         TempStr = valDay & vbTab & ValMonth & vbTab & valYear & vbTab
         For i = 1 To 5
             Plus5(i) = Replace(Plus5(i), "dd>", "")

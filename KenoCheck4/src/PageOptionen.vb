@@ -169,9 +169,6 @@ Public Class PageOptionen
     End Sub
 
     Private Sub btnExplore_Click(sender As Object, e As EventArgs) Handles btnExplore.Click
-        Dim lKenoFelder(70, 6, 1) As String
-        Dim LLines As Long
-
         On Error GoTo L0
 
         cmdlg1.Title = "Tippschein öffnen..."
