@@ -26,7 +26,7 @@ Public Class FrmUpdateNumbers
         Dim Data As String
         Dim pos As Integer
         Dim Datum As String
-        Dim Datum1 As String
+        Dim Abschnitt As String
         Dim Zahlen() As String
         Dim Plus5() As String
         Dim TempStr As String
@@ -58,11 +58,11 @@ Public Class FrmUpdateNumbers
             Exit Sub
         End If
         Datum = Mid(Data, pos - 11, 10)
-        Datum1 = Mid(Data, pos + 54, 400)
-        Datum1 = Replace(Datum1, "</dd>", "")
-        Datum1 = Replace(Datum1, "<dd>", "")
-        Datum1 = Replace(Datum1, vbCr, "")
-        Zahlen = Datum1.Split(vbLf)
+        Abschnitt = Mid(Data, pos + 54, 400)
+        Abschnitt = Replace(Abschnitt, "</dd>", "")
+        Abschnitt = Replace(Abschnitt, "<dd>", "")
+        Abschnitt = Replace(Abschnitt, vbCr, "")
+        Zahlen = Abschnitt.Split(vbLf)
         TextBox1.Text = Datum & " "
         For i = 0 To 19
             Zahlen(i) = Replace(Zahlen(i), vbCrLf, "")
@@ -71,9 +71,9 @@ Public Class FrmUpdateNumbers
             TextBox1.Text = TextBox1.Text & "," & Zahlen(i)
         Next
         TextBox1.Text = Replace(TextBox1.Text, vbCrLf, "")
-        Datum1 = Mid(Data, pos + 510, 90)
-        Datum1 = Replace(Datum1, "</dd>", "")
-        Plus5 = Datum1.Split("<")
+        Abschnitt = Mid(Data, pos + 510, 90)
+        Abschnitt = Replace(Abschnitt, "</dd>", "")
+        Plus5 = Abschnitt.Split("<")
         TextBox1.Text = TextBox1.Text & " Plus5:"
         For i = 1 To 5
             Plus5(i) = Replace(Plus5(i), vbCrLf, "")
