@@ -23,7 +23,7 @@ Partial Class PageOptionen
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(PageOptionen))
-        Me.CoShowKenoZiehung = New System.Windows.Forms.CheckBox()
+        Me.CkShowKenoZiehung = New System.Windows.Forms.CheckBox()
         Me.Label5 = New System.Windows.Forms.Label()
         Me.CoMinutes = New System.Windows.Forms.ComboBox()
         Me.Label4 = New System.Windows.Forms.Label()
@@ -47,15 +47,15 @@ Partial Class PageOptionen
         CType(Me.AxBackstageSeparator1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
-        'CoShowKenoZiehung
+        'CkShowKenoZiehung
         '
-        Me.CoShowKenoZiehung.AutoSize = True
-        Me.CoShowKenoZiehung.Location = New System.Drawing.Point(12, 247)
-        Me.CoShowKenoZiehung.Name = "CoShowKenoZiehung"
-        Me.CoShowKenoZiehung.Size = New System.Drawing.Size(199, 17)
-        Me.CoShowKenoZiehung.TabIndex = 34
-        Me.CoShowKenoZiehung.Text = "Hinweis für KENO Ziehung anzeigen"
-        Me.CoShowKenoZiehung.UseVisualStyleBackColor = True
+        Me.CkShowKenoZiehung.AutoSize = True
+        Me.CkShowKenoZiehung.Location = New System.Drawing.Point(12, 247)
+        Me.CkShowKenoZiehung.Name = "CkShowKenoZiehung"
+        Me.CkShowKenoZiehung.Size = New System.Drawing.Size(199, 17)
+        Me.CkShowKenoZiehung.TabIndex = 34
+        Me.CkShowKenoZiehung.Text = "Hinweis für KENO Ziehung anzeigen"
+        Me.CkShowKenoZiehung.UseVisualStyleBackColor = True
         '
         'Label5
         '
@@ -243,7 +243,7 @@ Partial Class PageOptionen
         Me.Controls.Add(Me.CoTheme)
         Me.Controls.Add(Me.AxBackstageSeparator1)
         Me.Controls.Add(Me.btnSave)
-        Me.Controls.Add(Me.CoShowKenoZiehung)
+        Me.Controls.Add(Me.CkShowKenoZiehung)
         Me.Controls.Add(Me.Label5)
         Me.Controls.Add(Me.CoMinutes)
         Me.Controls.Add(Me.Label4)
@@ -267,7 +267,7 @@ Partial Class PageOptionen
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents CoShowKenoZiehung As System.Windows.Forms.CheckBox
+    Friend WithEvents CkShowKenoZiehung As System.Windows.Forms.CheckBox
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents CoMinutes As System.Windows.Forms.ComboBox
     Friend WithEvents Label4 As System.Windows.Forms.Label

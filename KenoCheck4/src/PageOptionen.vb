@@ -71,7 +71,7 @@ Public Class PageOptionen
         End If
 
         If ShowZiehungsMessage = 1 Then
-            CoShowKenoZiehung.Checked = True
+            CkShowKenoZiehung.Checked = True
         End If
 
         Dim vtemp() As String = Split(DrawDate, ":")
@@ -134,7 +134,7 @@ Public Class PageOptionen
         regKey.SetValue("AutoUpdateNumbers", AutomatischesZahlenUpdate)
         regKey.SetValue("WaitMinutesIndex", WaitMinutesIndex)
 
-        If CoShowKenoZiehung.Checked = True Then
+        If CkShowKenoZiehung.Checked = True Then
             ShowZiehungsMessage = 1
         Else
             ShowZiehungsMessage = 0
