@@ -3,7 +3,7 @@ Public Class FrmAlarm
     ''' <summary>
     ''' Handles btn_Ziehung, not Button1.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Ziehung.Click
+    Private Sub btn_Ziehung_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Ziehung.Click
         Process.Start("http://www.keno.de/ziehung/")
         Me.Close()
     End Sub
@@ -11,7 +11,7 @@ Public Class FrmAlarm
     ''' <summary>
     ''' The borderless form has no title-bar close box; this X closes it.
     ''' </summary>
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Me.Close()
     End Sub
 
