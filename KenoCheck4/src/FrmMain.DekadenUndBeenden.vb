@@ -1,10 +1,7 @@
-Imports System.Windows.Forms.DataVisualization.Charting
 Imports KenoCheck4.ModPublicRibbon
-Imports KenoCheck4.ModPublic
 Imports Microsoft.Win32
 Imports System.Xml
 Imports KenoCheck4.ModDataBase
-Imports System.Text
 Imports System.IO
 
 Partial Public Class FrmMain

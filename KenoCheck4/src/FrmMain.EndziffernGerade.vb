@@ -1,7 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-Imports System.Data.OleDb
 Imports System.Drawing
 Imports System.Windows.Forms.DataVisualization.Charting
 

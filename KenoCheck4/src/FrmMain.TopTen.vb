@@ -1,12 +1,3 @@
-Imports System.Drawing.Drawing2D
-Imports System.Media
-Imports CPro
-Imports System.IO.Ports
-Imports System.Runtime.InteropServices
-Imports System.Data.SqlClient
-Imports System.Data.OleDb
-Imports System.Data.Common
-
 Partial Public Class FrmMain
     Inherits System.Windows.Forms.Form
 
