@@ -171,7 +171,6 @@ Partial Public Class FrmMain
 
         Dim lSeries As New System.Windows.Forms.DataVisualization.Charting.Series
         Dim liAnzahlSpalten As Integer
-        Dim liZeilenAnzeige As Integer
 
         ' Feste Einstellungen:
         liAnzahlSpalten = 10

@@ -16,8 +16,6 @@ Partial Public Class FrmMain
 
         Dim k As Integer
         Dim kk As Integer
-        Dim i As Integer
-        Dim Zahl As Integer = 0
         ' There is one counter per odd number, and each starts at 0. A number that never appears
         ' still gets a series, with the value 0.
         Dim ungerade1 As Integer

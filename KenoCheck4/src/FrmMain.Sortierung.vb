@@ -6,15 +6,11 @@ Partial Public Class FrmMain
         Dim k As Integer
         Dim r As Integer
         Dim temp As Integer
-        Dim max As Integer
         Dim arr(20) As Integer
 
         ' ReDim without Preserve discards earlier results, so each call rebuilds the table;
         ' columns 0 to 23 follow DataKenoArray's layout.
         ReDim ZiehungenArrSortet(23, ZiehungenCount + 1)
-
-        max = 70
-
 
         ' Rows are visited from index ZiehungenCount down to 0; each row is handled on its own, so
         ' the visiting order does not change the result.
