@@ -159,7 +159,7 @@ Partial Public Class FrmMain
         Try
             CPro2.Visible = True
             aktVersion = Get_Update()
-            If IsNewVersion(Application.ProductVersion.ToString, aktVersion) Then
+            If IsNewVersion(Application.ProductVersion, aktVersion) Then
                 lblUpdates.Text = "Neue Version vorhanden! (" & aktVersion & ")"
                 CPro2.Visible = False
                 lblDownload.Visible = True

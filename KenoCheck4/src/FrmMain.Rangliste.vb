@@ -179,7 +179,6 @@ Partial Class FrmMain
         Dim iIndex2 As Integer
         Dim ZahlMatch As Integer = 0
 
-        iLuck = 0
         If Siebzig = False Then
             For iIndex2 = 1 To ZiehungenAnzeigeCount
                 If ZiehungenArrAnzeige(3, iIndex2) >= Low And ZiehungenArrAnzeige(3, iIndex2) <= High Then

@@ -137,7 +137,6 @@ Partial Public Class FrmMain
             .Series.Item(3).Name = TopTen10(3, 0) & "-" & TopTen10(3, 1) & " mal"
             .Series.Item(3).ToolTip = "Zahl: " & TopTen10(3, 0) & "-" & TopTen10(3, 1) & " mal gezogen"
             .Series.Item(3).Points.AddXY(40, TopTen10(3, 1))
-            .Series.Item(3).Label = CStr(TopTen10(3, 0))
             .Series.Item(3).AxisLabel = CStr(TopTen10(3, 0))
             .Series.Item(3).Label = CStr(TopTen10(3, 0))
 
