@@ -52,36 +52,36 @@ Partial Class FrmMain
             i += 1
             hochsten = -1
         Next
-        Dim restart As Integer = 1
+        Dim Rang As Integer = 1
         Dim y As Integer
         ' Each outer pass places at most one rank, and the 70 passes bound the search. Once rank
         ' 20 is placed, later passes only rewrite TTopten19 with the same number.
         For RPlatz = 1 To 70
             For Ranking = 1 To 70
-                If ZahlenHäufigkeit(Ranking, 1) = restart Then
-                    Me.Controls("TTopten" & (restart - 1).ToString).Text = Ranking
+                If ZahlenHäufigkeit(Ranking, 1) = Rang Then
+                    Me.Controls("TTopten" & (Rang - 1).ToString).Text = Ranking
 
-                    If restart = 20 Then
+                    If Rang = 20 Then
                         Exit For
                     Else
-                        restart += 1
+                        Rang += 1
                         Exit For
                     End If
                 End If
             Next
         Next
 
-        restart = 70
+        Rang = 70
         y = 0
         ' TBadten0 receives rank 70, the least frequent number, and TBadten19 receives rank 51.
         For RPlatz = 1 To 70
             For Ranking = 1 To 70
-                If ZahlenHäufigkeit(Ranking, 1) = restart Then
+                If ZahlenHäufigkeit(Ranking, 1) = Rang Then
                     Me.Controls("TBadten" & y.ToString).Text = Ranking
-                    If restart = 51 Then
+                    If Rang = 51 Then
                         Exit For
                     Else
-                        restart -= 1
+                        Rang -= 1
                         y += 1
                         Exit For
                     End If
