@@ -170,10 +170,10 @@ Partial Public Class FrmMain
         laChartArea.AxisX.Interval = 100
 
         Dim lSeries As New System.Windows.Forms.DataVisualization.Charting.Series
-        Dim liAnzahlSpalten As Integer
+        Dim liBalkenBreite As Integer
 
         ' Feste Einstellungen:
-        liAnzahlSpalten = 10
+        liBalkenBreite = 10
 
         ' Hole die Einstellungen vom Control:
         With Me.ChartStat
@@ -197,9 +197,9 @@ Partial Public Class FrmMain
             ' here, since each new series is appended last.
             .Series("Series1").ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series1").BorderColor = System.Drawing.Color.Red
-            ' liAnzahlSpalten (10) sets the line width in pixels, which gives each Stock point the
+            ' liBalkenBreite (10) sets the line width in pixels, which gives each Stock point the
             ' thickness of a bar.
-            .Series(0).BorderWidth = liAnzahlSpalten
+            .Series(0).BorderWidth = liBalkenBreite
 
             '-----------------------------------------------------------------------
 
@@ -222,7 +222,7 @@ Partial Public Class FrmMain
             .Series.Add("Series2")
             .Series("Series2").ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series2").BorderColor = System.Drawing.Color.Red
-            .Series(1).BorderWidth = liAnzahlSpalten
+            .Series(1).BorderWidth = liBalkenBreite
 
             ' The counted number in the text keeps every series name distinct even when two counts
             ' are equal, and the chart needs distinct names.
@@ -234,7 +234,7 @@ Partial Public Class FrmMain
             .Series.Add("Series3")
             .Series("Series3").ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series3").BorderColor = System.Drawing.Color.Red
-            .Series(2).BorderWidth = liAnzahlSpalten
+            .Series(2).BorderWidth = liBalkenBreite
 
             .Series(2).Name = "Endzahl gerade 6: " & e6
             .Series(2).Points.AddXY(9, e6)
@@ -244,7 +244,7 @@ Partial Public Class FrmMain
             .Series.Add("Series4")
             .Series("Series4").ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series4").BorderColor = System.Drawing.Color.Red
-            .Series(3).BorderWidth = liAnzahlSpalten
+            .Series(3).BorderWidth = liBalkenBreite
 
             .Series(3).Name = "Endzahl gerade 8: " & e8
             .Series(3).Points.AddXY(12, e8)
@@ -256,7 +256,7 @@ Partial Public Class FrmMain
             .Series.Add("Series5")
             .Series("Series5").ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series5").BorderColor = System.Drawing.Color.Red
-            .Series(4).BorderWidth = liAnzahlSpalten
+            .Series(4).BorderWidth = liBalkenBreite
 
             .Series(4).Name = "Endzahl gerade 10: " & e10
             .Series(4).Points.AddXY(15, e10)
@@ -266,7 +266,7 @@ Partial Public Class FrmMain
             .Series.Add("Series6")
             .Series("Series6").ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series6").BorderColor = System.Drawing.Color.Red
-            .Series(5).BorderWidth = liAnzahlSpalten
+            .Series(5).BorderWidth = liBalkenBreite
 
             .Series(5).Name = "Endzahl gerade 12: " & e12
             .Series(5).Points.AddXY(18, e12)
@@ -276,7 +276,7 @@ Partial Public Class FrmMain
             .Series.Add("Series7")
             .Series("Series7").ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series7").BorderColor = System.Drawing.Color.Red
-            .Series(6).BorderWidth = liAnzahlSpalten
+            .Series(6).BorderWidth = liBalkenBreite
 
             .Series(6).Name = "Endzahl gerade 14: " & e14
             .Series(6).Points.AddXY(21, e14)
@@ -286,7 +286,7 @@ Partial Public Class FrmMain
             .Series.Add("Series8")
             .Series("Series8").ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series8").BorderColor = System.Drawing.Color.Red
-            .Series(7).BorderWidth = liAnzahlSpalten
+            .Series(7).BorderWidth = liBalkenBreite
 
             .Series(7).Name = "Endzahl gerade 16: " & e16
             .Series(7).Points.AddXY(24, e16)
@@ -298,7 +298,7 @@ Partial Public Class FrmMain
             .Series.Add("Series9")
             .Series("Series9").ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series9").BorderColor = System.Drawing.Color.Red
-            .Series(8).BorderWidth = liAnzahlSpalten
+            .Series(8).BorderWidth = liBalkenBreite
 
             .Series(8).Name = "Endzahl gerade 18: " & e18
             .Series(8).Points.AddXY(27, e18)
@@ -308,7 +308,7 @@ Partial Public Class FrmMain
             .Series.Add("Series10")
             .Series("Series10").ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series10").BorderColor = System.Drawing.Color.Red
-            .Series(9).BorderWidth = liAnzahlSpalten
+            .Series(9).BorderWidth = liBalkenBreite
 
             .Series(9).Name = "Endzahl gerade 20: " & e20
             .Series(9).Points.AddXY(30, e20)
@@ -318,7 +318,7 @@ Partial Public Class FrmMain
             .Series.Add("Series11")
             .Series("Series11").ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series11").BorderColor = System.Drawing.Color.Red
-            .Series(10).BorderWidth = liAnzahlSpalten
+            .Series(10).BorderWidth = liBalkenBreite
 
             .Series(10).Name = "Endzahl gerade 22: " & e22
             .Series(10).Points.AddXY(33, e22)
@@ -328,7 +328,7 @@ Partial Public Class FrmMain
             .Series.Add("Series12")
             .Series("Series12").ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series12").BorderColor = System.Drawing.Color.Red
-            .Series(11).BorderWidth = liAnzahlSpalten
+            .Series(11).BorderWidth = liBalkenBreite
 
             .Series(11).Name = "Endzahl gerade 24: " & e24
             .Series(11).Points.AddXY(36, e24)
@@ -340,7 +340,7 @@ Partial Public Class FrmMain
             .Series.Add("Series13")
             .Series("Series13").ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series13").BorderColor = System.Drawing.Color.Red
-            .Series(12).BorderWidth = liAnzahlSpalten
+            .Series(12).BorderWidth = liBalkenBreite
 
             .Series(12).Name = "Endzahl gerade 26: " & e26
             .Series(12).Points.AddXY(39, e26)
@@ -350,7 +350,7 @@ Partial Public Class FrmMain
             .Series.Add("Series14")
             .Series("Series14").ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series14").BorderColor = System.Drawing.Color.Red
-            .Series(13).BorderWidth = liAnzahlSpalten
+            .Series(13).BorderWidth = liBalkenBreite
 
             .Series(13).Name = "Endzahl gerade 28: " & e28
             .Series(13).Points.AddXY(42, e28)
@@ -360,7 +360,7 @@ Partial Public Class FrmMain
             .Series.Add("Series15")
             .Series("Series15").ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series15").BorderColor = System.Drawing.Color.Red
-            .Series(14).BorderWidth = liAnzahlSpalten
+            .Series(14).BorderWidth = liBalkenBreite
 
             .Series(14).Name = "Endzahl gerade 30: " & e30
             .Series(14).Points.AddXY(45, e30)
@@ -370,7 +370,7 @@ Partial Public Class FrmMain
             .Series.Add("Series16")
             .Series("Series16").ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series16").BorderColor = System.Drawing.Color.Red
-            .Series(15).BorderWidth = liAnzahlSpalten
+            .Series(15).BorderWidth = liBalkenBreite
 
             .Series(15).Name = "Endzahl gerade 32: " & e32
             .Series(15).Points.AddXY(48, e32)
@@ -382,7 +382,7 @@ Partial Public Class FrmMain
             .Series.Add("Series17")
             .Series("Series17").ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series17").BorderColor = System.Drawing.Color.Red
-            .Series(16).BorderWidth = liAnzahlSpalten
+            .Series(16).BorderWidth = liBalkenBreite
 
             .Series(16).Name = "Endzahl gerade 34: " & e34
             .Series(16).Points.AddXY(51, e34)
@@ -392,7 +392,7 @@ Partial Public Class FrmMain
             .Series.Add("Series18")
             .Series("Series18").ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series18").BorderColor = System.Drawing.Color.Red
-            .Series(17).BorderWidth = liAnzahlSpalten
+            .Series(17).BorderWidth = liBalkenBreite
 
             .Series(17).Name = "Endzahl gerade 36: " & e36
             .Series(17).Points.AddXY(54, e36)
@@ -402,7 +402,7 @@ Partial Public Class FrmMain
             .Series.Add("Series19")
             .Series("Series19").ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series19").BorderColor = System.Drawing.Color.Red
-            .Series(18).BorderWidth = liAnzahlSpalten
+            .Series(18).BorderWidth = liBalkenBreite
 
             .Series(18).Name = "Endzahl gerade 38: " & e38
             .Series(18).Points.AddXY(57, e38)
@@ -412,7 +412,7 @@ Partial Public Class FrmMain
             .Series.Add("Series20")
             .Series("Series20").ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series20").BorderColor = System.Drawing.Color.Red
-            .Series(19).BorderWidth = liAnzahlSpalten
+            .Series(19).BorderWidth = liBalkenBreite
 
             .Series(19).Name = "Endzahl gerade 40: " & e40
             .Series(19).Points.AddXY(60, e40)
@@ -425,7 +425,7 @@ Partial Public Class FrmMain
             .Series.Add("Series21")
             .Series("Series21").ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series21").BorderColor = System.Drawing.Color.Red
-            .Series(20).BorderWidth = liAnzahlSpalten
+            .Series(20).BorderWidth = liBalkenBreite
 
             .Series(20).Name = "Endzahl gerade 42: " & e42
             .Series(20).Points.AddXY(63, e42)
@@ -435,7 +435,7 @@ Partial Public Class FrmMain
             .Series.Add("Series22")
             .Series("Series22").ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series22").BorderColor = System.Drawing.Color.Red
-            .Series(21).BorderWidth = liAnzahlSpalten
+            .Series(21).BorderWidth = liBalkenBreite
 
             .Series(21).Name = "Endzahl gerade 44: " & e44
             .Series(21).Points.AddXY(66, e44)
@@ -445,7 +445,7 @@ Partial Public Class FrmMain
             .Series.Add("Series23")
             .Series("Series23").ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series23").BorderColor = System.Drawing.Color.Red
-            .Series(22).BorderWidth = liAnzahlSpalten
+            .Series(22).BorderWidth = liBalkenBreite
 
             .Series(22).Name = "Endzahl gerade 46: " & e46
             .Series(22).Points.AddXY(69, e46)
@@ -455,7 +455,7 @@ Partial Public Class FrmMain
             .Series.Add("Series24")
             .Series("Series24").ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series24").BorderColor = System.Drawing.Color.Red
-            .Series(23).BorderWidth = liAnzahlSpalten
+            .Series(23).BorderWidth = liBalkenBreite
 
             .Series(23).Name = "Endzahl gerade 48: " & e48
             .Series(23).Points.AddXY(72, e48)
@@ -467,7 +467,7 @@ Partial Public Class FrmMain
             .Series.Add("Series25")
             .Series("Series25").ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series25").BorderColor = System.Drawing.Color.Red
-            .Series(24).BorderWidth = liAnzahlSpalten
+            .Series(24).BorderWidth = liBalkenBreite
 
             .Series(24).Name = "Endzahl gerade 50: " & e50
             .Series(24).Points.AddXY(75, e50)
@@ -477,7 +477,7 @@ Partial Public Class FrmMain
             .Series.Add("Series26")
             .Series("Series26").ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series26").BorderColor = System.Drawing.Color.Red
-            .Series(25).BorderWidth = liAnzahlSpalten
+            .Series(25).BorderWidth = liBalkenBreite
 
             .Series(25).Name = "Endzahl gerade 52: " & e52
             .Series(25).Points.AddXY(78, e52)
@@ -487,7 +487,7 @@ Partial Public Class FrmMain
             .Series.Add("Series27")
             .Series("Series27").ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series27").BorderColor = System.Drawing.Color.Red
-            .Series(26).BorderWidth = liAnzahlSpalten
+            .Series(26).BorderWidth = liBalkenBreite
 
             .Series(26).Name = "Endzahl gerade 54: " & e54
             .Series(26).Points.AddXY(81, e54)
@@ -497,7 +497,7 @@ Partial Public Class FrmMain
             .Series.Add("Series28")
             .Series("Series28").ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series28").BorderColor = System.Drawing.Color.Red
-            .Series(27).BorderWidth = liAnzahlSpalten
+            .Series(27).BorderWidth = liBalkenBreite
 
             .Series(27).Name = "Endzahl gerade 56: " & e56
             .Series(27).Points.AddXY(84, e56)
@@ -509,7 +509,7 @@ Partial Public Class FrmMain
             .Series.Add("Series29")
             .Series("Series29").ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series29").BorderColor = System.Drawing.Color.Red
-            .Series(28).BorderWidth = liAnzahlSpalten
+            .Series(28).BorderWidth = liBalkenBreite
 
             .Series(28).Name = "Endzahl gerade 58: " & e58
             .Series(28).Points.AddXY(87, e58)
@@ -519,7 +519,7 @@ Partial Public Class FrmMain
             .Series.Add("Series30")
             .Series("Series30").ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series30").BorderColor = System.Drawing.Color.Red
-            .Series(29).BorderWidth = liAnzahlSpalten
+            .Series(29).BorderWidth = liBalkenBreite
 
             .Series(29).Name = "Endzahl gerade 60: " & e60
             .Series(29).Points.AddXY(90, e60)
@@ -532,7 +532,7 @@ Partial Public Class FrmMain
             .Series.Add("Series26")
             .Series("Series26").ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series26").BorderColor = System.Drawing.Color.Red
-            .Series(30).BorderWidth = liAnzahlSpalten
+            .Series(30).BorderWidth = liBalkenBreite
 
             .Series(30).Name = "Endzahl gerade 62: " & e62
             .Series(30).Points.AddXY(93, e62)
@@ -542,7 +542,7 @@ Partial Public Class FrmMain
             .Series.Add("Series27")
             .Series("Series27").ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series27").BorderColor = System.Drawing.Color.Red
-            .Series(31).BorderWidth = liAnzahlSpalten
+            .Series(31).BorderWidth = liBalkenBreite
 
             .Series(31).Name = "Endzahl gerade 64: " & e64
             .Series(31).Points.AddXY(96, e64)
@@ -552,7 +552,7 @@ Partial Public Class FrmMain
             .Series.Add("Series28")
             .Series("Series28").ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series28").BorderColor = System.Drawing.Color.Red
-            .Series(32).BorderWidth = liAnzahlSpalten
+            .Series(32).BorderWidth = liBalkenBreite
 
             .Series(32).Name = "Endzahl gerade 66: " & e66
             .Series(32).Points.AddXY(99, e66)
@@ -562,7 +562,7 @@ Partial Public Class FrmMain
             .Series.Add("Series29")
             .Series("Series29").ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series29").BorderColor = System.Drawing.Color.Red
-            .Series(33).BorderWidth = liAnzahlSpalten
+            .Series(33).BorderWidth = liBalkenBreite
 
             .Series(33).Name = "Endzahl gerade 68: " & e68
             .Series(33).Points.AddXY(102, e68)
@@ -572,7 +572,7 @@ Partial Public Class FrmMain
             .Series.Add("Series30")
             .Series("Series30").ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series30").BorderColor = System.Drawing.Color.Red
-            .Series(34).BorderWidth = liAnzahlSpalten
+            .Series(34).BorderWidth = liBalkenBreite
 
             ' Series(34) is the 35th and last series. Index n always shows the number 2 × (n + 1),
             ' here 70 at X 105.

@@ -75,9 +75,9 @@ Partial Public Class FrmMain
         Next
 
         'Daten erstellen
-        Dim lcAufTeiler As Integer
+        Dim lcBalkenBreite As Integer
 
-        lcAufTeiler = 10
+        lcBalkenBreite = 10
 
         ' The box colours are read only after SelectColor, so the chart matches the current
         ' coFarben choice.
@@ -98,7 +98,7 @@ Partial Public Class FrmMain
             .Series("Series1").ChartType = DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series1").BorderColor = LastTT0.BackColor
             ' A Stock series with one point and a 10-pixel border draws as a single thick bar.
-            .Series.Item(0).BorderWidth = lcAufTeiler
+            .Series.Item(0).BorderWidth = lcBalkenBreite
             .ChartAreas.Add(ChartArea)
 
             ' Renaming frees the name "Series1" before the next Add. Every "SeriesN" lookup in
@@ -113,7 +113,7 @@ Partial Public Class FrmMain
             .Series.Add("Series2")
             .Series("Series2").ChartType = DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series2").BorderColor = LastTT1.BackColor
-            .Series.Item(1).BorderWidth = lcAufTeiler
+            .Series.Item(1).BorderWidth = lcBalkenBreite
             .Series.Item(1).Name = TopTen10(1, 0) & "-" & TopTen10(1, 1) & " mal"
             .Series.Item(1).ToolTip = "Zahl: " & TopTen10(1, 0) & "-" & TopTen10(1, 1) & " mal gezogen"
             .Series.Item(1).Points.AddXY(20, TopTen10(1, 1))
@@ -123,7 +123,7 @@ Partial Public Class FrmMain
             .Series.Add("Series3")
             .Series("Series3").ChartType = DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series3").BorderColor = LastTT2.BackColor
-            .Series.Item(2).BorderWidth = lcAufTeiler
+            .Series.Item(2).BorderWidth = lcBalkenBreite
             .Series.Item(2).Name = TopTen10(2, 0) & "-" & TopTen10(2, 1) & " mal"
             .Series.Item(2).ToolTip = "Zahl: " & TopTen10(2, 0) & "-" & TopTen10(2, 1) & " mal gezogen"
             .Series.Item(2).Points.AddXY(30, TopTen10(2, 1))
@@ -133,7 +133,7 @@ Partial Public Class FrmMain
             .Series.Add("Series4")
             .Series("Series4").ChartType = DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series4").BorderColor = LastTT3.BackColor
-            .Series.Item(3).BorderWidth = lcAufTeiler
+            .Series.Item(3).BorderWidth = lcBalkenBreite
             .Series.Item(3).Name = TopTen10(3, 0) & "-" & TopTen10(3, 1) & " mal"
             .Series.Item(3).ToolTip = "Zahl: " & TopTen10(3, 0) & "-" & TopTen10(3, 1) & " mal gezogen"
             .Series.Item(3).Points.AddXY(40, TopTen10(3, 1))
@@ -143,7 +143,7 @@ Partial Public Class FrmMain
             .Series.Add("Series5")
             .Series("Series5").ChartType = DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series5").BorderColor = LastTT4.BackColor
-            .Series.Item(4).BorderWidth = lcAufTeiler
+            .Series.Item(4).BorderWidth = lcBalkenBreite
             .Series.Item(4).Name = TopTen10(4, 0) & "-" & TopTen10(4, 1) & " mal"
             .Series.Item(4).ToolTip = "Zahl: " & TopTen10(4, 0) & "-" & TopTen10(4, 1) & " mal gezogen"
             .Series.Item(4).Points.AddXY(50, TopTen10(4, 1))
@@ -153,7 +153,7 @@ Partial Public Class FrmMain
             .Series.Add("Series6")
             .Series("Series6").ChartType = DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series6").BorderColor = LastTT5.BackColor
-            .Series.Item(5).BorderWidth = lcAufTeiler
+            .Series.Item(5).BorderWidth = lcBalkenBreite
             .Series.Item(5).Name = TopTen10(5, 0) & "-" & TopTen10(5, 1) & " mal"
             .Series.Item(5).ToolTip = "Zahl: " & TopTen10(5, 0) & "-" & TopTen10(5, 1) & " mal gezogen"
             .Series.Item(5).Points.AddXY(60, TopTen10(5, 1))
@@ -163,7 +163,7 @@ Partial Public Class FrmMain
             .Series.Add("Series7")
             .Series("Series7").ChartType = DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series7").BorderColor = LastTT6.BackColor
-            .Series.Item(6).BorderWidth = lcAufTeiler
+            .Series.Item(6).BorderWidth = lcBalkenBreite
             .Series.Item(6).Name = TopTen10(6, 0) & "-" & TopTen10(6, 1) & " mal"
             .Series.Item(6).ToolTip = "Zahl: " & TopTen10(6, 0) & "-" & TopTen10(6, 1) & " mal gezogen"
             .Series.Item(6).Points.AddXY(70, TopTen10(6, 1))
@@ -173,7 +173,7 @@ Partial Public Class FrmMain
             .Series.Add("Series8")
             .Series("Series8").ChartType = DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series8").BorderColor = LastTT7.BackColor
-            .Series.Item(7).BorderWidth = lcAufTeiler
+            .Series.Item(7).BorderWidth = lcBalkenBreite
             .Series.Item(7).Name = TopTen10(7, 0) & "-" & TopTen10(7, 1) & " mal"
             .Series.Item(7).ToolTip = "Zahl: " & TopTen10(7, 0) & "-" & TopTen10(7, 1) & " mal gezogen"
             .Series.Item(7).Points.AddXY(80, TopTen10(7, 1))
@@ -183,7 +183,7 @@ Partial Public Class FrmMain
             .Series.Add("Series9")
             .Series("Series9").ChartType = DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series9").BorderColor = LastTT8.BackColor
-            .Series.Item(8).BorderWidth = lcAufTeiler
+            .Series.Item(8).BorderWidth = lcBalkenBreite
             .Series.Item(8).Name = TopTen10(8, 0) & "-" & TopTen10(8, 1) & " mal"
             .Series.Item(8).ToolTip = "Zahl: " & TopTen10(8, 0) & "-" & TopTen10(8, 1) & " mal gezogen"
             .Series.Item(8).Points.AddXY(90, TopTen10(8, 1))
@@ -193,7 +193,7 @@ Partial Public Class FrmMain
             .Series.Add("Series10")
             .Series("Series10").ChartType = DataVisualization.Charting.SeriesChartType.Stock
             .Series("Series10").BorderColor = LastTT9.BackColor
-            .Series.Item(9).BorderWidth = lcAufTeiler
+            .Series.Item(9).BorderWidth = lcBalkenBreite
             .Series.Item(9).Name = TopTen10(9, 0) & "-" & TopTen10(9, 1) & " mal"
             .Series.Item(9).ToolTip = "Zahl: " & TopTen10(9, 0) & "-" & TopTen10(9, 1) & " mal gezogen"
             .Series.Item(9).Points.AddXY(100, TopTen10(9, 1))
