@@ -108,15 +108,12 @@ Public Class FrmGewinnAuskunft
         ' current culture; it is read back in that culture and split as day.month.year.
         sTemp = Split(CDate(sDate).ToString("d.M.yyyy"), ".")
 
-        d = sTemp(0)
         ' Val drops leading zeros and the result is stored back as text, so a part "03" becomes
         ' "3". For the year only the first four characters of the third part are used, which cuts
         ' off a trailing time.
-        d = Val(d)
-        m = sTemp(1)
-        m = Val(m)
-        y = Mid(sTemp(2), 1, 4)
-        y = Val(y)
+        d = Val(sTemp(0))
+        m = Val(sTemp(1))
+        y = Val(Mid(sTemp(2), 1, 4))
         'Meladung löschen
         For i = 0 To 19
             ' The string indexer of Controls matches names without regard to case, so "tZiehung"
@@ -193,24 +190,16 @@ Public Class FrmGewinnAuskunft
     End Function
 
     Private Sub btnBack_Click(sender As Object, e As EventArgs) Handles btnBack.Click
-        Dim irk1 As Integer = -1
-        Dim dDatum As DateTime
-
         ' Assigning Value raises ValueChanged, which already calls Find_Ziehung, so the call below
         ' repeats the lookup for the same date. A date outside the picker's MinDate or MaxDate
         ' makes the assignment throw.
-        dDatum = DateAdd("d", irk1, DTPicker1.Value)
-        DTPicker1.Value = dDatum
+        DTPicker1.Value = DateAdd("d", -1, DTPicker1.Value)
         Find_Ziehung(DTPicker1.Value)
     End Sub
 
     Private Sub btnForward_Click(sender As Object, e As EventArgs) Handles btnForward.Click
-        Dim irk1 As Integer = 1
-        Dim dDatum As DateTime
-
         ' Same as btnBack_Click, one day forward.
-        dDatum = DateAdd("d", irk1, DTPicker1.Value)
-        DTPicker1.Value = dDatum
+        DTPicker1.Value = DateAdd("d", 1, DTPicker1.Value)
         Find_Ziehung(DTPicker1.Value)
     End Sub
 
