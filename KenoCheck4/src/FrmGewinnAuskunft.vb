@@ -116,10 +116,8 @@ Public Class FrmGewinnAuskunft
         y = Val(Mid(sTemp(2), 1, 4))
         'Meladung löschen
         For i = 0 To 19
-            ' The string indexer of Controls matches names without regard to case, so "tZiehung"
-            ' finds the TZiehung fields.
-            Me.Controls("tZiehung" & i).BackColor = Color.White
-            Me.Controls("tZiehung" & i).Text = ""
+            Me.Controls("TZiehung" & i).BackColor = Color.White
+            Me.Controls("TZiehung" & i).Text = ""
 
         Next i
         'TPlus5 Feldern löschen
@@ -235,7 +233,7 @@ Public Class FrmGewinnAuskunft
             GroupBox1.Controls("TZahl" & i).BackColor = Color.White
         Next i
         For i = 0 To 19
-            Me.Controls("tZiehung" & i).BackColor = Color.White
+            Me.Controls("TZiehung" & i).BackColor = Color.White
         Next i
         ' Every highlight is reset to white before the Plus 5 chain below, because that chain
         ' reads BackColor to decide whether to go on. A yellow left from an earlier evaluation
@@ -249,25 +247,25 @@ Public Class FrmGewinnAuskunft
         ' every digit to its right is already yellow, so only an unbroken run that ends at the
         ' last digit is highlighted. For example, draw 12345 against tip 99345 marks the last
         ' three digits.
-        If Me.Controls("TPlus5" & 4).Text = GroupBox1.Controls("TTPlus5" & 4).Text Then
-            Me.Controls("TPlus5" & 4).BackColor = Color.Yellow
-            GroupBox1.Controls("TTPlus5" & 4).BackColor = Color.Yellow
+        If TPlus54.Text = TTPlus54.Text Then
+            TPlus54.BackColor = Color.Yellow
+            TTPlus54.BackColor = Color.Yellow
         End If
-        If Me.Controls("TPlus5" & 3).Text = GroupBox1.Controls("TTPlus5" & 3).Text And Me.Controls("TPlus5" & 4).BackColor = Color.Yellow Then
-            Me.Controls("TPlus5" & 3).BackColor = Color.Yellow
-            GroupBox1.Controls("TTPlus5" & 3).BackColor = Color.Yellow
+        If TPlus53.Text = TTPlus53.Text And TPlus54.BackColor = Color.Yellow Then
+            TPlus53.BackColor = Color.Yellow
+            TTPlus53.BackColor = Color.Yellow
         End If
-        If Me.Controls("TPlus5" & 2).Text = GroupBox1.Controls("TTPlus5" & 2).Text And Me.Controls("TPlus5" & 3).BackColor = Color.Yellow Then
-            Me.Controls("TPlus5" & 2).BackColor = Color.Yellow
-            GroupBox1.Controls("TTPlus5" & 2).BackColor = Color.Yellow
+        If TPlus52.Text = TTPlus52.Text And TPlus53.BackColor = Color.Yellow Then
+            TPlus52.BackColor = Color.Yellow
+            TTPlus52.BackColor = Color.Yellow
         End If
-        If Me.Controls("TPlus5" & 1).Text = GroupBox1.Controls("TTPlus5" & 1).Text And Me.Controls("TPlus5" & 2).BackColor = Color.Yellow Then
-            Me.Controls("TPlus5" & 1).BackColor = Color.Yellow
-            GroupBox1.Controls("TTPlus5" & 1).BackColor = Color.Yellow
+        If TPlus51.Text = TTPlus51.Text And TPlus52.BackColor = Color.Yellow Then
+            TPlus51.BackColor = Color.Yellow
+            TTPlus51.BackColor = Color.Yellow
         End If
-        If Me.Controls("TPlus5" & 0).Text = GroupBox1.Controls("TTPlus5" & 0).Text And Me.Controls("TPlus5" & 1).BackColor = Color.Yellow Then
-            Me.Controls("TPlus5" & 0).BackColor = Color.Yellow
-            GroupBox1.Controls("TTPlus5" & 0).BackColor = Color.Yellow
+        If TPlus50.Text = TTPlus50.Text And TPlus51.BackColor = Color.Yellow Then
+            TPlus50.BackColor = Color.Yellow
+            TTPlus50.BackColor = Color.Yellow
         End If
 
 
@@ -277,11 +275,11 @@ Public Class FrmGewinnAuskunft
         For i = 0 To 9
             For ii = 0 To 19
                 ' If Gewinnzahl = Ziehungszahl
-                If GroupBox1.Controls("TZahl" & i).Text = Me.Controls("tZiehung" & ii).Text And Me.Controls("tZiehung" & ii).BackColor <> Color.Green Then
+                If GroupBox1.Controls("TZahl" & i).Text = Me.Controls("TZiehung" & ii).Text And Me.Controls("TZiehung" & ii).BackColor <> Color.Green Then
                     ' Gewinnzahl auf Grün
                     GroupBox1.Controls("TZahl" & i).BackColor = Color.Green
                     ' Gezogene Zahl auf Grün
-                    Me.Controls("tZiehung" & ii).BackColor = Color.Green
+                    Me.Controls("TZiehung" & ii).BackColor = Color.Green
                     ' Every drawn number matched adds one hit, and this count is the Treffer
                     ' passed to GewinnErmittlung.
                     Treffer = Treffer + 1
@@ -295,7 +293,7 @@ Public Class FrmGewinnAuskunft
         GewinnErmittlung(Treffer, CoKenoTyp.SelectedIndex + 2, GetEinsatz(CoEinsatz.SelectedIndex))
 
         ' +5 Auswerten
-        GewinnPlus5(GroupBox1.Controls("TTPlus5" & 0).Text, GroupBox1.Controls("TTPlus5" & 1).Text, GroupBox1.Controls("TTPlus5" & 2).Text, GroupBox1.Controls("TTPlus5" & 3).Text, GroupBox1.Controls("TTPlus5" & 4).Text)
+        GewinnPlus5(TTPlus50.Text, TTPlus51.Text, TTPlus52.Text, TTPlus53.Text, TTPlus54.Text)
 
 
     End Sub
@@ -332,15 +330,15 @@ Public Class FrmGewinnAuskunft
         End If
 
         'Treffer
-        If Zahl5 = Me.Controls("TPlus5" & 4).Text Then
+        If Zahl5 = TPlus54.Text Then
             iGewinn = 2
-            If Zahl4 = Me.Controls("TPlus5" & 3).Text Then
+            If Zahl4 = TPlus53.Text Then
                 iGewinn = 5
-                If Zahl3 = Me.Controls("TPlus5" & 2).Text Then
+                If Zahl3 = TPlus52.Text Then
                     iGewinn = 50
-                    If Zahl2 = Me.Controls("TPlus5" & 1).Text Then
+                    If Zahl2 = TPlus51.Text Then
                         iGewinn = 500
-                        If Zahl1 = Me.Controls("TPlus5" & 0).Text Then
+                        If Zahl1 = TPlus50.Text Then
                             iGewinn = 5000
                         End If
                     End If
