@@ -4,7 +4,6 @@ Public Class FrmTipp
     ''' Paint_Tipp writes the positions and CheckPosition reads them, boxes 1 to 70.
     ''' </summary>
     Dim PTipBox(70, 5) As Integer
-    Dim iIndex As Integer
     Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
         Me.Close()
     End Sub
@@ -184,8 +183,7 @@ Public Class FrmTipp
     End Sub
 
     Private Sub btnOpen_Click(sender As Object, e As EventArgs) Handles btnOpen.Click
-        Dim x, y, z As Integer
-        Dim Tarr(70, 6, 1) As String
+        Dim x As Integer
 
         ' Any error while choosing or reading the file ends the handler without a message.
         On Error GoTo L0
@@ -218,20 +216,13 @@ L0:
         Dim somewhere As Integer
         Dim ygesamt As Integer
         Dim zjetzt As Integer
-        Dim mark1, mark2, mark3 As String
         Dim iKenoID(3) As Long
-        Dim sTemp As String
 
         ' A file shorter than four bytes throws here.
         byFile = IO.File.ReadAllBytes(sFilename)
 
         iKenoID(0) = byFile(2)
         iKenoID(1) = byFile(3)
-
-
-        mark1 = Chr(&HFF) & Chr(iKenoID(0)) & Chr(iKenoID(1))
-        mark2 = Chr(&HFE) & Chr(iKenoID(0)) & Chr(iKenoID(1))
-        mark3 = Chr(&HFD) & Chr(iKenoID(0)) & Chr(iKenoID(1))
 
         For x = 1 To UBound(byFile, 1) - 3
             If byFile(x) = &HFF And byFile(x + 1) = &H2 And byFile(x + 2) = &H0 Then somewhere += 1
@@ -281,11 +272,9 @@ L0:
 
     End Sub
     Private Sub btnNew_Click(sender As Object, e As EventArgs) Handles btnNew.Click
-        Dim x, y As Integer
-        Dim sCaption As String
+        Dim x As Integer
 
-        sCaption = "Datenbank schließen?"
-        If MsgBox("Sind Sie sicher das Sie eine neue Tippdatenbank erstellen wollen?(Geöffnete Datenbank wird geschlossen!", MsgBoxStyle.YesNo, sCaption) = MsgBoxResult.Yes Then
+        If MsgBox("Sind Sie sicher das Sie eine neue Tippdatenbank erstellen wollen?(Geöffnete Datenbank wird geschlossen!", MsgBoxStyle.YesNo, "Datenbank schließen?") = MsgBoxResult.Yes Then
             ' Starts over with one slip (UBound 1); the keno type index "0", i.e. type 2, is set
             ' for fields 0 to 5 of that slip.
             ReDim TippsArr(71, 6, 1)
@@ -498,10 +487,8 @@ L0:
 
     Private Sub btnErstellen_Click(sender As Object, e As EventArgs) Handles btnErstellen.Click
         Dim x, y, Ktyp, a As Integer
-        Dim moda As Integer
 
-        moda = CoModusAuto.SelectedIndex
-        If moda = 0 Then
+        If CoModusAuto.SelectedIndex = 0 Then
             For x = 0 To 69
                 ' Cleared entries are "" rather than "0"; only "1" is tested as a mark.
                 TippsArr(x, CoSpiel.SelectedIndex, CoSchein.SelectedIndex) = ""
