@@ -75,20 +75,17 @@ Public Class FrmTipp
         Paint_Tipp()
     End Sub
     Private Sub Paint_Tipp()
-        Dim i As Integer
         Dim xindex2 As Integer
         Dim x As Integer
         Dim y As Integer
-        Dim w As Integer
-        Dim h As Integer
-        Dim indicator As Integer
+        Dim iSpalte As Integer
+        Dim iZeile As Integer
+        Dim iZahl As Integer
         Dim fnt As Font
-        Dim stringdraw As String
         Dim MyBrush As SolidBrush
         Dim MyBrush1 As SolidBrush
         Dim MyBrushFont As SolidBrush
         Dim g As Graphics
-        Dim myPen As Pen
         Dim sf As StringFormat
 
         ' Nothing is drawn or positioned before Shown sets Loadfinished, so box positions are all
@@ -96,7 +93,6 @@ Public Class FrmTipp
         If Loadfinished = False Then Exit Sub
 
         fnt = New Font("Arial", 12)
-        stringdraw = "1"
         MyBrush = New SolidBrush(Color.Gray)
         MyBrush1 = New SolidBrush(Color.Red)
         MyBrushFont = New SolidBrush(Color.Black)
@@ -107,32 +103,32 @@ Public Class FrmTipp
         g = PicTipp.CreateGraphics()
         x = 0 'Start-X-Position für die Kästchen
         y = 0 'Start-Y-Position für die Kästchen
-        w = 0 'Spalte
-        h = 0 'Zeile
+        iSpalte = 0 'Spalte
+        iZeile = 0 'Zeile
 
         'Erster Wert muss gesetzt werden da er nur wenn er True ist gemalt wird
-        PTipBox(0, 1) = w ' Damit ein Wert gespichert ist da sonst error
-        PTipBox(0, 2) = h ' Damit ein Wert gespichert ist da sonst error
+        PTipBox(0, 1) = x ' Damit ein Wert gespichert ist da sonst error
+        PTipBox(0, 2) = y ' Damit ein Wert gespichert ist da sonst error
 
-        For indicator = 1 To 70
+        For iZahl = 1 To 70
             ' Seven boxes per row on a 30 px pitch with 25 px boxes; number 8 starts row two at
             ' (0, 30), number 15 row three at (0, 60).
-            If y = 7 Then
-                y = 0
-                w = 0
-                h = h + 30
-                x = x + 1
+            If iSpalte = 7 Then
+                iSpalte = 0
+                x = 0
+                y = y + 30
+                iZeile = iZeile + 1
             End If
 
 
-            ' Positions are stored before the row guard so CheckPosition finds every drawn box; x
-            ' counts finished rows, and 70 boxes fill rows 0 to 9.
-            PTipBox(indicator, 1) = w ' Damit ein Wert gespichert ist da sonst error
-            PTipBox(indicator, 2) = h ' Damit ein Wert gespichert ist da sonst error
+            ' Positions are stored before the row guard so CheckPosition finds every drawn box;
+            ' iZeile counts finished rows, and 70 boxes fill rows 0 to 9.
+            PTipBox(iZahl, 1) = x ' Damit ein Wert gespichert ist da sonst error
+            PTipBox(iZahl, 2) = y ' Damit ein Wert gespichert ist da sonst error
             'Kästchen mal setzen
-            If x = 10 Then Exit For
+            If iZeile = 10 Then Exit For
             ' A single digit is shifted 5 px to sit centred in the box, two digits only 1 px.
-            If indicator < 10 Then
+            If iZahl < 10 Then
                 xindex2 = 5
             Else
                 xindex2 = 1
@@ -140,19 +136,18 @@ Public Class FrmTipp
 
             ' Number n is stored at index n - 1; the second index is the play field (0 to 4), the
             ' third the slip, and only "1" counts as marked.
-            If TippsArr(indicator - 1, CoSpiel.SelectedIndex, CoSchein.SelectedIndex) = "1" Then
+            If TippsArr(iZahl - 1, CoSpiel.SelectedIndex, CoSchein.SelectedIndex) = "1" Then
                 '                                     Color, X,   Y, Breit, Hoch
-                g.FillRectangle(MyBrush1, New Rectangle(w, h, 25, 25))
+                g.FillRectangle(MyBrush1, New Rectangle(x, y, 25, 25))
             Else
-                g.FillRectangle(MyBrush, New Rectangle(w, h, 25, 25))
+                g.FillRectangle(MyBrush, New Rectangle(x, y, 25, 25))
             End If
             'Zahlen zentriert reinschreiben
             '                     String, Font, Color, X,         Y,         Format
-            stringdraw = indicator.ToString
-            g.DrawString(stringdraw, fnt, MyBrushFont, w + xindex2, h + 3, sf)
+            g.DrawString(iZahl.ToString, fnt, MyBrushFont, x + xindex2, y + 3, sf)
 
-            w = w + 30
-            y = y + 1
+            x = x + 30
+            iSpalte = iSpalte + 1
         Next
         'Scheinchen anstupsen
         PicSchein.Refresh()
