@@ -208,7 +208,7 @@ L0:
     Private Sub Open_Tipp(ByVal sFilename As String)
         Dim byFile() As Byte
         Dim x, y, z As Long
-        Dim somewhere As Integer
+        Dim iSchein As Integer
         Dim ygesamt As Integer
         Dim zjetzt As Integer
         Dim iKenoID(3) As Long
@@ -220,16 +220,16 @@ L0:
         iKenoID(1) = byFile(3)
 
         For x = 1 To UBound(byFile, 1) - 3
-            If byFile(x) = &HFF And byFile(x + 1) = &H2 And byFile(x + 2) = &H0 Then somewhere += 1
+            If byFile(x) = &HFF And byFile(x + 1) = &H2 And byFile(x + 2) = &H0 Then iSchein += 1
         Next
 
-        somewhere = 0
+        iSchein = 0
         For y = 0 To UBound(byFile, 1) - 4
             x = y
             ' A slip block starts at FF 02 00, each field inside it at FE 02 00, and a FD 02 00
             ' entry carries one number byte, stored only when below 71.
             If byFile(x) = &HFF And byFile(x + 1) = &H2 And byFile(x + 2) = &H0 Then
-                somewhere += 1
+                iSchein += 1
 
                 ygesamt = 0
                 x = x + 3
@@ -242,7 +242,7 @@ L0:
                         Do
                             If byFile(x) = &HFD And byFile(x + 1) = &H2 And byFile(x + 2) = &H0 Then
                                 If byFile(x + 3) < 71 Then
-                                    TippsArr(zjetzt, ygesamt, somewhere) = Chr(byFile(x + 3))
+                                    TippsArr(zjetzt, ygesamt, iSchein) = Chr(byFile(x + 3))
                                     x = x + 1
                                 End If
                                 x += 2
@@ -604,8 +604,8 @@ Start:
         Dim Y As Single = e.MarginBounds.Top
         Dim lineHeight As Single
         Dim stext As String
-        Dim iColor As Integer
-        Dim itest As Integer
+        Dim iFeld As Integer
+        Dim iZahl As Integer
 
 
         MyFont = New Font("Arial", 10)
@@ -622,17 +622,17 @@ Start:
 
         ' Column 6 is scanned as well, and the text is reset only after a field has been printed.
         ' Row 70 holds the field's Keno type (list index, type minus 2), not a number.
-        For iColor = 0 To 6
-            For itest = 0 To 69
-                If TippsArr(itest, iColor, Val(CoSchein.Text) - 1) = "1" Then stext = stext & itest + 1 & ","
+        For iFeld = 0 To 6
+            For iZahl = 0 To 69
+                If TippsArr(iZahl, iFeld, Val(CoSchein.Text) - 1) = "1" Then stext = stext & iZahl + 1 & ","
             Next
             If Len(stext) > 0 Then
                 'Kopfzeile Tippfeld setzen
-                e.Graphics.DrawString("Tippfeld " & (iColor + 1).ToString, hBold, _
+                e.Graphics.DrawString("Tippfeld " & (iFeld + 1).ToString, hBold, _
                  Brushes.Black, X, Y)
                 Y += lineHeight
                 'Kopfzeile 2
-                e.Graphics.DrawString("Kenotyp " & Val(TippsArr(70, iColor, Val(CoSchein.Text) - 1)) + 2 & "   Mein Tipp: " & stext, MyFont, _
+                e.Graphics.DrawString("Kenotyp " & Val(TippsArr(70, iFeld, Val(CoSchein.Text) - 1)) + 2 & "   Mein Tipp: " & stext, MyFont, _
                  Brushes.Black, X, Y)
                 Y += lineHeight
                 stext = ""
