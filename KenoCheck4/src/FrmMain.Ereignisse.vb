@@ -1,8 +1,3 @@
-Imports System.Threading
-Imports System.Data.SqlClient
-Imports System.Drawing.Imaging
-Imports System.Data.OleDb
-
 Partial Public Class FrmMain
     Inherits System.Windows.Forms.Form
 

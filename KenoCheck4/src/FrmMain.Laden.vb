@@ -1,15 +1,5 @@
 Imports XtremeCommandBars
 Imports System.IO
-Imports KenoCheck4.CDeklarationen
-Imports KenoCheck4.ModDataBase
-Imports Microsoft.Win32
-Imports System.Data.SqlClient
-Imports System.Windows.Forms.DataVisualization.Charting
-Imports System.Drawing.Drawing2D
-Imports System.Threading
-Imports System.Net.Mail
-Imports System.Security.Cryptography
-Imports System.Reflection
 
 Partial Public Class FrmMain
     Inherits System.Windows.Forms.Form
