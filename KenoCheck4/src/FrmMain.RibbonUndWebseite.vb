@@ -18,7 +18,7 @@ Partial Public Class FrmMain
             CurTheme = CLng(GetSetting("KenoCheck4", "Theme", "ID", ""))
         Else
             CurTheme = 0
-            SaveSetting("KenoCheck4", "Theme", "ID", CStr(2))
+            SaveSetting("KenoCheck4", "Theme", "ID", "2")
         End If
         Select Case CurTheme
             Case 0
@@ -32,11 +32,10 @@ Partial Public Class FrmMain
                 "VisualStudio2015Blue.ini")
 
         End Select
-        Dim menuBar = CType(Ribbon.ActiveMenuBar, XtremeCommandBars.RibbonBar)
         Ribbon.Icons = ImageManager.Icons
 
 
-        Ribbon.VisualTheme = CType(16, XtremeCommandBars.XTPVisualTheme)
+        Ribbon.VisualTheme = XtremeCommandBars.XTPVisualTheme.xtpThemeVisualStudio2015
 
         Ribbon.EnableOffice2007Frame(False)
         Btnsyst = RibbonBarKeno.AddSystemButton
@@ -99,11 +98,9 @@ Partial Public Class FrmMain
         Ribbon.SetAllCaps(True)
         Ribbon.StatusBar.SetAllCaps(True)
         RibbonBarKeno.EnableFrameTheme()
-        Dim xx As XtremeCommandBars.XTPBackImage
-        xx = CType(7, XtremeCommandBars.XTPBackImage)
 
 
-        Ribbon.SetOfficeSetBackImage(xx)
+        Ribbon.SetOfficeSetBackImage(XtremeCommandBars.XTPBackImage.XTPGeometry)
 
         Btnsyst = RibbonBarKeno.AddSystemButton
         Btnsyst.IconId = 1
