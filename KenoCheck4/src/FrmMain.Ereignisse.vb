@@ -146,7 +146,7 @@ Partial Public Class FrmMain
 
         Dim dtmNow As Date
         Dim sVal As String
-        Dim intMnTest As Long
+        Dim barHeight As Long
 
 
         dtmNow = Now
@@ -155,7 +155,7 @@ Partial Public Class FrmMain
         If Not AppClosing Then
             Dim timeDiff As TimeSpan
             Dim dtmNext As Date
-            Dim LngInh As Long
+            Dim alarmTop As Long
 
             ' Today at the draw time DrawDate (HH:MM:SS), whatever the culture's date format.
             dtmNext = Today.Add(TimeSpan.Parse(DrawDate))
@@ -168,8 +168,8 @@ Partial Public Class FrmMain
 
             ' Shows days:hours:minutes:seconds with each part padded to two digits; for example, 1
             ' hour 5 minutes 9 seconds gives "00:01:05:09".
-            sVal = Add_Zeros(CType(timeDiff.Days, Integer).ToString) + ":" + Add_Zeros(CType(timeDiff.Hours, Integer).ToString) + ":" +
-                Add_Zeros(CType(timeDiff.Minutes, Integer).ToString) + ":" + Add_Zeros(CType(timeDiff.Seconds, Integer).ToString)
+            sVal = Add_Zeros(timeDiff.Days.ToString) + ":" + Add_Zeros(timeDiff.Hours.ToString) + ":" +
+                Add_Zeros(timeDiff.Minutes.ToString) + ":" + Add_Zeros(timeDiff.Seconds.ToString)
 
 
             lblCountDown.Text = sVal
@@ -182,7 +182,7 @@ Partial Public Class FrmMain
                     ' The height difference between the screen and its working area is the bottom
                     ' band reserved outside the working area. It is used to keep the alarm above
                     ' that band.
-                    intMnTest = .Bounds.Height - .WorkingArea.Height
+                    barHeight = .Bounds.Height - .WorkingArea.Height
                 End With
 
 
@@ -191,7 +191,7 @@ Partial Public Class FrmMain
                 Opavalue = Screen.PrimaryScreen.Bounds.Width
                 ' Sets the alarm's top so its bottom edge rests on that band; for example, 1080 -
                 ' 200 - 40 gives 840.
-                LngInh = Screen.PrimaryScreen.Bounds.Height - FrmAlarm.Height - intMnTest
+                alarmTop = Screen.PrimaryScreen.Bounds.Height - FrmAlarm.Height - barHeight
 
                 If ShowZiehungsMessage = 1 Then
                     Timer3.Enabled = True
@@ -200,7 +200,7 @@ Partial Public Class FrmMain
 
                     ' The position is set after Show so the shown form starts off-screen before
                     ' Timer3 moves it.
-                    FrmAlarm.DesktopLocation = New System.Drawing.Point(CInt(Opavalue), CInt(LngInh))
+                    FrmAlarm.DesktopLocation = New System.Drawing.Point(CInt(Opavalue), CInt(alarmTop))
                 End If
 
                 ' The results refresh is scheduled whether or not the alarm message is enabled.
