@@ -188,7 +188,7 @@ Partial Public Class FrmMain
 
                 ' The alarm starts at the right screen edge, fully off-screen, and Timer3 slides
                 ' it left from here.
-                Opavalue = Screen.PrimaryScreen.Bounds.Width
+                SlideInX = Screen.PrimaryScreen.Bounds.Width
                 ' Sets the alarm's top so its bottom edge rests on that band; for example, 1080 -
                 ' 200 - 40 gives 840.
                 alarmTop = Screen.PrimaryScreen.Bounds.Height - FrmAlarm.Height - barHeight
@@ -200,7 +200,7 @@ Partial Public Class FrmMain
 
                     ' The position is set after Show so the shown form starts off-screen before
                     ' Timer3 moves it.
-                    FrmAlarm.DesktopLocation = New System.Drawing.Point(CInt(Opavalue), CInt(alarmTop))
+                    FrmAlarm.DesktopLocation = New System.Drawing.Point(CInt(SlideInX), CInt(alarmTop))
                 End If
 
                 ' The results refresh is scheduled whether or not the alarm message is enabled.
@@ -252,16 +252,16 @@ Partial Public Class FrmMain
     ''' </summary>
     Private Sub Timer3_Tick(sender As Object, e As System.EventArgs) Handles Timer3.Tick
 
-        FrmAlarm.DesktopLocation = New System.Drawing.Point(CInt(Opavalue), FrmAlarm.Top)
+        FrmAlarm.DesktopLocation = New System.Drawing.Point(CInt(SlideInX), FrmAlarm.Top)
 
         ' The check runs after the move, so the last step may overshoot. The snap below corrects
         ' the overshoot in the same tick.
-        If Opavalue < (Screen.PrimaryScreen.Bounds.Width - FrmAlarm.Width) Then
+        If SlideInX < (Screen.PrimaryScreen.Bounds.Width - FrmAlarm.Width) Then
             Timer3.Enabled = False
             FrmAlarm.DesktopLocation = New System.Drawing.Point((Screen.PrimaryScreen.Bounds.Width - FrmAlarm.Width), FrmAlarm.Top)
         End If
 
-        Opavalue = Opavalue - 20
+        SlideInX = SlideInX - 20
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As System.EventArgs)
@@ -290,18 +290,18 @@ Partial Public Class FrmMain
     End Sub
 
     ''' <summary>
-    ''' Same slide-in as Timer3, but for FrmAutoUpdate. It shares Opavalue with Timer3, so it starts
-    ''' from whatever value Opavalue holds when it is enabled.
+    ''' Same slide-in as Timer3, but for FrmAutoUpdate. It shares SlideInX with Timer3, so it starts
+    ''' from whatever value SlideInX holds when it is enabled.
     ''' </summary>
     Private Sub Timer4_Tick(sender As Object, e As System.EventArgs) Handles Timer4.Tick
-        FrmAutoUpdate.DesktopLocation = New System.Drawing.Point(CInt(Opavalue), FrmAutoUpdate.Top)
+        FrmAutoUpdate.DesktopLocation = New System.Drawing.Point(CInt(SlideInX), FrmAutoUpdate.Top)
 
-        If Opavalue < (Screen.PrimaryScreen.Bounds.Width - FrmAutoUpdate.Width) Then
+        If SlideInX < (Screen.PrimaryScreen.Bounds.Width - FrmAutoUpdate.Width) Then
             Timer4.Enabled = False
             FrmAutoUpdate.DesktopLocation = New System.Drawing.Point((Screen.PrimaryScreen.Bounds.Width - FrmAutoUpdate.Width), FrmAutoUpdate.Top)
         End If
 
-        Opavalue = Opavalue - 20
+        SlideInX = SlideInX - 20
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As System.EventArgs) Handles Button2.Click

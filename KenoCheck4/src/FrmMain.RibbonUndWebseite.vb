@@ -321,11 +321,11 @@ Partial Public Class FrmMain
         baroffset = Screen.PrimaryScreen.Bounds.Height - FrmAutoUpdate.Height - barheigth
 
         ' The notice starts at the screen's right edge, e.g. x = 1920 on a 1920 pixel wide screen.
-        Opavalue = barwidth
+        SlideInX = barwidth
         Timer4.Enabled = True
         FrmAutoUpdate.lblZiehung.Text = "Neueste Ziehung vom " & Tag & "." & Monat & "." & Jahr & " wurde hinzugefügt."
         FrmAutoUpdate.Show()
-        FrmAutoUpdate.DesktopLocation = New Point(CInt(Opavalue), baroffset)
+        FrmAutoUpdate.DesktopLocation = New Point(CInt(SlideInX), baroffset)
 
 
     End Sub

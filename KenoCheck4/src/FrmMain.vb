@@ -29,7 +29,7 @@ Partial Public Class FrmMain
 	Private UserColor10 As Drawing.Color
 
 	Private AppClosing As Boolean
-	Private Opavalue As Long
+	Private SlideInX As Long
 	Private WaitForWebPageRead As Integer
 	''' <summary>
 	''' Until assigned, this holds Nothing rather than an empty string, so anything reading it
