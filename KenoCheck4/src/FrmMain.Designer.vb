@@ -93,9 +93,9 @@ Partial Class FrmMain
         Me.CPro1 = New CPro.CPro()
         Me.CPro2 = New CPro.CPro()
         Me.PBar1 = New System.Windows.Forms.ProgressBar()
-        Me.TextBox1 = New System.Windows.Forms.TextBox()
-        Me.Button1 = New System.Windows.Forms.Button()
-        Me.Button2 = New System.Windows.Forms.Button()
+        Me.txtLetzteZiehung = New System.Windows.Forms.TextBox()
+        Me.btnAktualisieren = New System.Windows.Forms.Button()
+        Me.btnNachtragen = New System.Windows.Forms.Button()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.LastTT0 = New System.Windows.Forms.TextBox()
         Me.LastTT1 = New System.Windows.Forms.TextBox()
@@ -382,28 +382,28 @@ Partial Class FrmMain
         Me.PBar1.Size = New System.Drawing.Size(230, 16)
         Me.PBar1.TabIndex = 18
         '
-        'TextBox1
+        'txtLetzteZiehung
         '
-        Me.TextBox1.Location = New System.Drawing.Point(248, 694)
-        Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(590, 20)
-        Me.TextBox1.TabIndex = 19
+        Me.txtLetzteZiehung.Location = New System.Drawing.Point(248, 694)
+        Me.txtLetzteZiehung.Name = "txtLetzteZiehung"
+        Me.txtLetzteZiehung.Size = New System.Drawing.Size(590, 20)
+        Me.txtLetzteZiehung.TabIndex = 19
         '
-        'Button1
+        'btnAktualisieren
         '
-        Me.Button1.Location = New System.Drawing.Point(846, 692)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(80, 23)
-        Me.Button1.Text = "Aktualisieren"
-        Me.Button1.TabIndex = 20
+        Me.btnAktualisieren.Location = New System.Drawing.Point(846, 692)
+        Me.btnAktualisieren.Name = "btnAktualisieren"
+        Me.btnAktualisieren.Size = New System.Drawing.Size(80, 23)
+        Me.btnAktualisieren.Text = "Aktualisieren"
+        Me.btnAktualisieren.TabIndex = 20
         '
-        'Button2
+        'btnNachtragen
         '
-        Me.Button2.Location = New System.Drawing.Point(930, 692)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(80, 23)
-        Me.Button2.Text = "Nachtragen"
-        Me.Button2.TabIndex = 21
+        Me.btnNachtragen.Location = New System.Drawing.Point(930, 692)
+        Me.btnNachtragen.Name = "btnNachtragen"
+        Me.btnNachtragen.Size = New System.Drawing.Size(80, 23)
+        Me.btnNachtragen.Text = "Nachtragen"
+        Me.btnNachtragen.TabIndex = 21
         '
         'Label4
         '
@@ -1424,9 +1424,9 @@ Partial Class FrmMain
         Me.Controls.Add(Me.LastTT1)
         Me.Controls.Add(Me.LastTT0)
         Me.Controls.Add(Me.Label4)
-        Me.Controls.Add(Me.Button2)
-        Me.Controls.Add(Me.Button1)
-        Me.Controls.Add(Me.TextBox1)
+        Me.Controls.Add(Me.btnNachtragen)
+        Me.Controls.Add(Me.btnAktualisieren)
+        Me.Controls.Add(Me.txtLetzteZiehung)
         Me.Controls.Add(Me.PBar1)
         Me.Controls.Add(Me.CPro2)
         Me.Controls.Add(Me.CPro1)

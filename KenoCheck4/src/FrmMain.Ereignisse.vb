@@ -268,7 +268,7 @@ Partial Public Class FrmMain
 
     End Sub
 
-    Private Sub Button1_Click_1(sender As Object, e As System.EventArgs) Handles Button1.Click
+    Private Sub btnAktualisieren_Click(sender As Object, e As System.EventArgs) Handles btnAktualisieren.Click
 
         Read_From_WebPage()
 
@@ -304,7 +304,7 @@ Partial Public Class FrmMain
         SlideInX = SlideInX - 20
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As System.EventArgs) Handles Button2.Click
+    Private Sub btnNachtragen_Click(sender As Object, e As System.EventArgs) Handles btnNachtragen.Click
         FrmUpdateNumbers.Show()
     End Sub
 

@@ -201,7 +201,7 @@ Partial Public Class FrmMain
 
 
         CPro1.Visible = True
-        TextBox1.Text = ""
+        txtLetzteZiehung.Text = ""
 
         Dim request As System.Net.HttpWebRequest
         Dim response As System.Net.HttpWebResponse = Nothing
@@ -234,11 +234,11 @@ Partial Public Class FrmMain
             CPro1.Visible = False
             Exit Sub
         End If
-        TextBox1.Text = LastZiehung & " "
+        txtLetzteZiehung.Text = LastZiehung & " "
         For x = 0 To 19
             ZString(x) = Replace(ZString(x), "/", "")
             ZString(x) = Replace(ZString(x), "<", "")
-            TextBox1.Text = TextBox1.Text & "," & ZString(x)
+            txtLetzteZiehung.Text = txtLetzteZiehung.Text & "," & ZString(x)
         Next
 
         WebZahl = Mid(responseData, PosStart + 360, 48)
@@ -250,12 +250,12 @@ Partial Public Class FrmMain
             CPro1.Visible = False
             Exit Sub
         End If
-        TextBox1.Text = TextBox1.Text & " Plus5:"
+        txtLetzteZiehung.Text = txtLetzteZiehung.Text & " Plus5:"
         For x = 1 To 5
-            TextBox1.Text = TextBox1.Text & CStr(Val(Replace(PlusString(x), "dd>", "")))
+            txtLetzteZiehung.Text = txtLetzteZiehung.Text & CStr(Val(Replace(PlusString(x), "dd>", "")))
         Next
-        TextBox1.Text = Replace(TextBox1.Text, "dd>", "")
-        TextBox1.Text = Replace(TextBox1.Text, "<", "")
+        txtLetzteZiehung.Text = Replace(txtLetzteZiehung.Text, "dd>", "")
+        txtLetzteZiehung.Text = Replace(txtLetzteZiehung.Text, "<", "")
         ' Val drops leading zeros, so "07" is stored as "7"; the duplicate check below compares
         ' these strings against DataKenoArray, so both must use the same form.
         Tag = Val(Mid(LastZiehung, 1, 2)).ToString

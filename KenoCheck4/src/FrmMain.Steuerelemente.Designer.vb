@@ -19,11 +19,11 @@ Partial Class FrmMain
     Friend WithEvents Label20 As Label
     Friend WithEvents TrayIcon1 As NotifyIcon
     Friend WithEvents Timer3 As Timer
-    Friend WithEvents Button1 As Button
-    Friend WithEvents TextBox1 As TextBox
+    Friend WithEvents btnAktualisieren As Button
+    Friend WithEvents txtLetzteZiehung As TextBox
     Friend WithEvents tmrAutoUpdate As Timer
     Friend WithEvents Timer4 As Timer
-    Friend WithEvents Button2 As Button
+    Friend WithEvents btnNachtragen As Button
     Friend WithEvents ToolStripStatusLabel1 As ToolStripStatusLabel
     Friend WithEvents MenuTray As ContextMenuStrip
     Friend WithEvents ToolStripMenuItem1 As ToolStripMenuItem
