@@ -198,8 +198,8 @@ Partial Class FrmMain
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.ColorDialog1 = New System.Windows.Forms.ColorDialog()
         Me.Timer2 = New System.Windows.Forms.Timer(Me.components)
-        Me.Timer3 = New System.Windows.Forms.Timer(Me.components)
-        Me.Timer4 = New System.Windows.Forms.Timer(Me.components)
+        Me.tmrAlarmEinblenden = New System.Windows.Forms.Timer(Me.components)
+        Me.tmrHinweisEinblenden = New System.Windows.Forms.Timer(Me.components)
         Me.tmrAutoUpdate = New System.Windows.Forms.Timer(Me.components)
         Me.MenuTray = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.TrayIcon1 = New System.Windows.Forms.NotifyIcon(Me.components)
@@ -1320,13 +1320,13 @@ Partial Class FrmMain
         '
         Me.Timer2.Interval = 1000
         '
-        'Timer3
+        'tmrAlarmEinblenden
         '
-        Me.Timer3.Interval = 10
+        Me.tmrAlarmEinblenden.Interval = 10
         '
-        'Timer4
+        'tmrHinweisEinblenden
         '
-        Me.Timer4.Interval = 10
+        Me.tmrHinweisEinblenden.Interval = 10
         '
         'tmrAutoUpdate
         '

@@ -186,20 +186,20 @@ Partial Public Class FrmMain
                 End With
 
 
-                ' The alarm starts at the right screen edge, fully off-screen, and Timer3 slides
-                ' it left from here.
+                ' The alarm starts at the right screen edge, fully off-screen, and
+                ' tmrAlarmEinblenden slides it left from here.
                 SlideInX = Screen.PrimaryScreen.Bounds.Width
                 ' Sets the alarm's top so its bottom edge rests on that band; for example, 1080 -
                 ' 200 - 40 gives 840.
                 alarmTop = Screen.PrimaryScreen.Bounds.Height - FrmAlarm.Height - barHeight
 
                 If ShowZiehungsMessage = 1 Then
-                    Timer3.Enabled = True
+                    tmrAlarmEinblenden.Enabled = True
                     'Alarm anzeigen
                     FrmAlarm.Show()
 
                     ' The position is set after Show so the shown form starts off-screen before
-                    ' Timer3 moves it.
+                    ' tmrAlarmEinblenden moves it.
                     FrmAlarm.DesktopLocation = New System.Drawing.Point(CInt(SlideInX), CInt(alarmTop))
                 End If
 
@@ -250,14 +250,14 @@ Partial Public Class FrmMain
     ''' snaps there and the timer stops. For example, with a 1920-pixel screen and a 300-pixel
     ''' alarm, it stops at 1620.
     ''' </summary>
-    Private Sub Timer3_Tick(sender As Object, e As System.EventArgs) Handles Timer3.Tick
+    Private Sub tmrAlarmEinblenden_Tick(sender As Object, e As System.EventArgs) Handles tmrAlarmEinblenden.Tick
 
         FrmAlarm.DesktopLocation = New System.Drawing.Point(CInt(SlideInX), FrmAlarm.Top)
 
         ' The check runs after the move, so the last step may overshoot. The snap below corrects
         ' the overshoot in the same tick.
         If SlideInX < (Screen.PrimaryScreen.Bounds.Width - FrmAlarm.Width) Then
-            Timer3.Enabled = False
+            tmrAlarmEinblenden.Enabled = False
             FrmAlarm.DesktopLocation = New System.Drawing.Point((Screen.PrimaryScreen.Bounds.Width - FrmAlarm.Width), FrmAlarm.Top)
         End If
 
@@ -290,14 +290,14 @@ Partial Public Class FrmMain
     End Sub
 
     ''' <summary>
-    ''' Same slide-in as Timer3, but for FrmAutoUpdate. It shares SlideInX with Timer3, so it starts
-    ''' from whatever value SlideInX holds when it is enabled.
+    ''' Same slide-in as tmrAlarmEinblenden, but for FrmAutoUpdate. It shares SlideInX with
+    ''' tmrAlarmEinblenden, so it starts from whatever value SlideInX holds when it is enabled.
     ''' </summary>
-    Private Sub Timer4_Tick(sender As Object, e As System.EventArgs) Handles Timer4.Tick
+    Private Sub tmrHinweisEinblenden_Tick(sender As Object, e As System.EventArgs) Handles tmrHinweisEinblenden.Tick
         FrmAutoUpdate.DesktopLocation = New System.Drawing.Point(CInt(SlideInX), FrmAutoUpdate.Top)
 
         If SlideInX < (Screen.PrimaryScreen.Bounds.Width - FrmAutoUpdate.Width) Then
-            Timer4.Enabled = False
+            tmrHinweisEinblenden.Enabled = False
             FrmAutoUpdate.DesktopLocation = New System.Drawing.Point((Screen.PrimaryScreen.Bounds.Width - FrmAutoUpdate.Width), FrmAutoUpdate.Top)
         End If
 

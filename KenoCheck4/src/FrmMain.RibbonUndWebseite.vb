@@ -322,7 +322,7 @@ Partial Public Class FrmMain
 
         ' The notice starts at the screen's right edge, e.g. x = 1920 on a 1920 pixel wide screen.
         SlideInX = barwidth
-        Timer4.Enabled = True
+        tmrHinweisEinblenden.Enabled = True
         FrmAutoUpdate.lblZiehung.Text = "Neueste Ziehung vom " & Tag & "." & Monat & "." & Jahr & " wurde hinzugefügt."
         FrmAutoUpdate.Show()
         FrmAutoUpdate.DesktopLocation = New Point(CInt(SlideInX), baroffset)

@@ -18,11 +18,11 @@ Partial Class FrmMain
     Friend WithEvents Timer2 As Timer
     Friend WithEvents Label20 As Label
     Friend WithEvents TrayIcon1 As NotifyIcon
-    Friend WithEvents Timer3 As Timer
+    Friend WithEvents tmrAlarmEinblenden As Timer
     Friend WithEvents btnAktualisieren As Button
     Friend WithEvents txtLetzteZiehung As TextBox
     Friend WithEvents tmrAutoUpdate As Timer
-    Friend WithEvents Timer4 As Timer
+    Friend WithEvents tmrHinweisEinblenden As Timer
     Friend WithEvents btnNachtragen As Button
     Friend WithEvents ToolStripStatusLabel1 As ToolStripStatusLabel
     Friend WithEvents MenuTray As ContextMenuStrip
