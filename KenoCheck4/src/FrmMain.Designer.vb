@@ -203,7 +203,7 @@ Partial Class FrmMain
         Me.tmrAutoUpdate = New System.Windows.Forms.Timer(Me.components)
         Me.MenuTray = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.TrayIcon1 = New System.Windows.Forms.NotifyIcon(Me.components)
-        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.JetztFanVonCYRELINAufFacebookWerdenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.JetztCYRELINAufTwitterFolgenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.JetztCYRELINAufGoogleFolgenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SchließenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -1333,7 +1333,7 @@ Partial Class FrmMain
         '
         'MenuTray
         '
-        Me.MenuTray.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem1, Me.JetztCYRELINAufTwitterFolgenToolStripMenuItem, Me.JetztCYRELINAufGoogleFolgenToolStripMenuItem, Me.SchließenToolStripMenuItem})
+        Me.MenuTray.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.JetztFanVonCYRELINAufFacebookWerdenToolStripMenuItem, Me.JetztCYRELINAufTwitterFolgenToolStripMenuItem, Me.JetztCYRELINAufGoogleFolgenToolStripMenuItem, Me.SchließenToolStripMenuItem})
         Me.MenuTray.Name = "MenuTray"
         '
         'TrayIcon1
@@ -1341,10 +1341,10 @@ Partial Class FrmMain
         Me.TrayIcon1.Text = "KenoCheck"
         Me.TrayIcon1.Visible = True
         '
-        'ToolStripMenuItem1
+        'JetztFanVonCYRELINAufFacebookWerdenToolStripMenuItem
         '
-        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Text = "Jetzt Fan von CYRELIN auf Facebook werden"
+        Me.JetztFanVonCYRELINAufFacebookWerdenToolStripMenuItem.Name = "JetztFanVonCYRELINAufFacebookWerdenToolStripMenuItem"
+        Me.JetztFanVonCYRELINAufFacebookWerdenToolStripMenuItem.Text = "Jetzt Fan von CYRELIN auf Facebook werden"
         '
         'JetztCYRELINAufTwitterFolgenToolStripMenuItem
         '

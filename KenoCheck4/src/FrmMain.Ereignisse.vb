@@ -308,7 +308,7 @@ Partial Public Class FrmMain
         FrmUpdateNumbers.Show()
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(sender As Object, e As System.EventArgs) Handles ToolStripMenuItem1.Click
+    Private Sub JetztFanVonCYRELINAufFacebookWerdenToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles JetztFanVonCYRELINAufFacebookWerdenToolStripMenuItem.Click
         Process.Start("https://www.facebook.com/examplesoft")
     End Sub
 

@@ -26,7 +26,7 @@ Partial Class FrmMain
     Friend WithEvents btnNachtragen As Button
     Friend WithEvents ToolStripStatusLabel1 As ToolStripStatusLabel
     Friend WithEvents MenuTray As ContextMenuStrip
-    Friend WithEvents ToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents JetztFanVonCYRELINAufFacebookWerdenToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents JetztCYRELINAufTwitterFolgenToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents JetztCYRELINAufGoogleFolgenToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents SchließenToolStripMenuItem As ToolStripMenuItem
