@@ -96,8 +96,8 @@ Partial Public Class FrmMain
         End With
 
         Try
-            If Not Directory.Exists(System.Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) + "\CYRELIN\KenoCheck4\Data") Then
-                Directory.CreateDirectory(System.Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) + "\CYRELIN\KenoCheck4\Data")
+            If Not Directory.Exists(KenoUserFolderData) Then
+                Directory.CreateDirectory(KenoUserFolderData)
                 FileCopy(System.Windows.Forms.Application.StartupPath + "\" + "data_plus5.txt", KenoUserFolderData + "\" + "data_plus5.txt")
                 FileCopy(System.Windows.Forms.Application.StartupPath + "\" + "data_keno.txt", KenoUserFolderData + "\" + "data_keno.txt")
             Else
@@ -260,12 +260,10 @@ Partial Public Class FrmMain
             My.Computer.Network.DownloadFile("https://www.lotto-bayern.de/pfe/static/gamebroker_2/de/download_files/archiv_keno.zip", KenoUserFolder + "\Keno.zip")
 
 
-            Dim unZipPath As String = KenoUserFolder + "\Keno.zip"
-            Dim targetDir As String = KenoUserFolder
             ' The archive holds Data\data_keno.txt and Data\data_plus5.txt; existing files are replaced.
-            Using archive As Compression.ZipArchive = Compression.ZipFile.OpenRead(unZipPath)
+            Using archive As Compression.ZipArchive = Compression.ZipFile.OpenRead(KenoUserFolder + "\Keno.zip")
                 For Each entry As Compression.ZipArchiveEntry In archive.Entries
-                    Compression.ZipFileExtensions.ExtractToFile(entry, Path.Combine(targetDir, entry.FullName), True)
+                    Compression.ZipFileExtensions.ExtractToFile(entry, Path.Combine(KenoUserFolder, entry.FullName), True)
                 Next
             End Using
         Catch ex As Exception
