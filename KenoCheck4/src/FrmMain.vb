@@ -5,19 +5,7 @@ Partial Public Class FrmMain
 	'Ribbon Bar
 	Public RibbonBarKeno As XtremeCommandBars.RibbonBar
 	Public BackstageView As XtremeCommandBars.RibbonBackstageView
-	Private RibbonBar As XtremeCommandBars.RibbonBar
-	Private MenüDatei As XtremeCommandBars.CommandBarPopup
-	Private Controlfile As XtremeCommandBars.CommandBarControl
 	Public ControlOptions As XtremeCommandBars.RibbonBackstageTab
-
-	''' <summary>
-	''' Dim at class level is Private, and these Long fields hold 64-bit values that stay 0 until
-	''' set.
-	''' </summary>
-	Dim iCellColor1 As Long
-	Dim iCellColor2 As Long
-	Dim iCellColor3 As Long
-
 
 	''' <summary>
 	''' A single "As Drawing.Color" types every name in the list, so all ten UserColor fields are
@@ -30,12 +18,6 @@ Partial Public Class FrmMain
 
 	Private AppClosing As Boolean
 	Private SlideInX As Long
-	Private WaitForWebPageRead As Integer
-	''' <summary>
-	''' Until assigned, this holds Nothing rather than an empty string, so anything reading it
-	''' before the first assignment has to allow for that.
-	''' </summary>
-	Private LastDate As String
 	Public SwitchPane As XtremeCommandBars.StatusBarPane
 
 	Friend WithEvents CommandBars As AxXtremeCommandBars.AxCommandBars
