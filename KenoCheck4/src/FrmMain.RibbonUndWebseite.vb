@@ -195,7 +195,7 @@ Partial Public Class FrmMain
         Dim Jahr As String
         Dim S As String
         Dim x As Integer
-        Dim barheigth As Integer
+        Dim barheight As Integer
         Dim barwidth As Integer
         Dim baroffset As Integer
 
@@ -315,10 +315,10 @@ Partial Public Class FrmMain
 
         ' This is the height the working area lacks, e.g. bounds 1080 and working area 1040 give
         ' 40.
-        barheigth = Screen.PrimaryScreen.Bounds.Height - Screen.PrimaryScreen.WorkingArea.Height
+        barheight = Screen.PrimaryScreen.Bounds.Height - Screen.PrimaryScreen.WorkingArea.Height
         barwidth = Screen.PrimaryScreen.Bounds.Width
         ' Places the notice so its bottom edge sits on that strip's top edge.
-        baroffset = Screen.PrimaryScreen.Bounds.Height - FrmAutoUpdate.Height - barheigth
+        baroffset = Screen.PrimaryScreen.Bounds.Height - FrmAutoUpdate.Height - barheight
 
         ' The notice starts at the screen's right edge, e.g. x = 1920 on a 1920 pixel wide screen.
         SlideInX = barwidth
