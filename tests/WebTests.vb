@@ -199,7 +199,7 @@ Public Class WebTests
                       Dim kultur = Threading.Thread.CurrentThread.CurrentCulture
                       Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
                       Try
-                          Rufe(f, "Timer2_Tick", f.Timer2, EventArgs.Empty)
+                          Rufe(f, "tmrCountDown_Tick", f.tmrCountDown, EventArgs.Empty)
                       Finally
                           Threading.Thread.CurrentThread.CurrentCulture = kultur
                       End Try

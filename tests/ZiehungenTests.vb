@@ -183,7 +183,7 @@ Public Class ZiehungenTests
                   Dim gezeigt = daten.Skip(10).ToList()
                   ' Hits of a draw in decade d (1-9, 10-19 … 60-69), 70 counting in the first when mit70.
                   Dim treffer = Function(z As Integer(), d As Integer, mit70 As Boolean) z.Count(Function(n) (n >= Math.Max(1, d * 10) And n <= d * 10 + 9) Or (mit70 And d = 0 And n = 70))
-                  Dim boxen = Function(name As String) Enumerable.Range(0, 7).Select(Function(d) CInt(f.Panel2.Controls(name & d).Text)).ToList()
+                  Dim boxen = Function(name As String) Enumerable.Range(0, 7).Select(Function(d) CInt(f.PanelDekaden.Controls(name & d).Text)).ToList()
 
                   f.CZahlen.SelectedIndex = 2
                   f.CK70.Checked = True

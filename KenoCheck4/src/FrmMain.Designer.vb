@@ -151,10 +151,10 @@ Partial Class FrmMain
         Me.TBadTen17 = New System.Windows.Forms.TextBox()
         Me.TBadTen18 = New System.Windows.Forms.TextBox()
         Me.TBadTen19 = New System.Windows.Forms.TextBox()
-        Me.Panel1 = New System.Windows.Forms.Panel()
+        Me.PanelZiehungen = New System.Windows.Forms.Panel()
         Me.GridKeno = New System.Windows.Forms.DataGridView()
         Me.ChartTopTen = New System.Windows.Forms.DataVisualization.Charting.Chart()
-        Me.Panel2 = New System.Windows.Forms.Panel()
+        Me.PanelDekaden = New System.Windows.Forms.Panel()
         Me.Label7 = New System.Windows.Forms.Label()
         Me.CZahlen = New System.Windows.Forms.ComboBox()
         Me.CK70 = New System.Windows.Forms.CheckBox()
@@ -182,7 +182,7 @@ Partial Class FrmMain
         Me.TDekadenÜbersicht4 = New System.Windows.Forms.TextBox()
         Me.TDekadenÜbersicht5 = New System.Windows.Forms.TextBox()
         Me.TDekadenÜbersicht6 = New System.Windows.Forms.TextBox()
-        Me.Panel3 = New System.Windows.Forms.Panel()
+        Me.PanelStatistik = New System.Windows.Forms.Panel()
         Me.Label6 = New System.Windows.Forms.Label()
         Me.CoStatistik = New System.Windows.Forms.ComboBox()
         Me.LAnzeige = New System.Windows.Forms.Label()
@@ -197,7 +197,7 @@ Partial Class FrmMain
         Me.ChartStat = New System.Windows.Forms.DataVisualization.Charting.Chart()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.ColorDialog1 = New System.Windows.Forms.ColorDialog()
-        Me.Timer2 = New System.Windows.Forms.Timer(Me.components)
+        Me.tmrCountDown = New System.Windows.Forms.Timer(Me.components)
         Me.tmrAlarmEinblenden = New System.Windows.Forms.Timer(Me.components)
         Me.tmrHinweisEinblenden = New System.Windows.Forms.Timer(Me.components)
         Me.tmrAutoUpdate = New System.Windows.Forms.Timer(Me.components)
@@ -212,9 +212,9 @@ Partial Class FrmMain
         CType(Me.Grid_Ranking, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GridKeno, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GridStat, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.Panel1.SuspendLayout()
-        Me.Panel2.SuspendLayout()
-        Me.Panel3.SuspendLayout()
+        Me.PanelZiehungen.SuspendLayout()
+        Me.PanelDekaden.SuspendLayout()
+        Me.PanelStatistik.SuspendLayout()
         Me.MenuTray.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -900,14 +900,14 @@ Partial Class FrmMain
         Me.TBadTen19.Size = New System.Drawing.Size(30, 20)
         Me.TBadTen19.TabIndex = 76
         '
-        'Panel1
+        'PanelZiehungen
         '
-        Me.Panel1.Location = New System.Drawing.Point(248, 148)
-        Me.Panel1.Name = "Panel1"
-        Me.Panel1.Size = New System.Drawing.Size(760, 540)
-        Me.Panel1.TabIndex = 77
-        Me.Panel1.Controls.Add(Me.GridKeno)
-        Me.Panel1.Controls.Add(Me.ChartTopTen)
+        Me.PanelZiehungen.Location = New System.Drawing.Point(248, 148)
+        Me.PanelZiehungen.Name = "PanelZiehungen"
+        Me.PanelZiehungen.Size = New System.Drawing.Size(760, 540)
+        Me.PanelZiehungen.TabIndex = 77
+        Me.PanelZiehungen.Controls.Add(Me.GridKeno)
+        Me.PanelZiehungen.Controls.Add(Me.ChartTopTen)
         '
         'GridKeno
         '
@@ -927,40 +927,40 @@ Partial Class FrmMain
         Me.ChartTopTen.Size = New System.Drawing.Size(760, 540)
         Me.ChartTopTen.TabIndex = 79
         '
-        'Panel2
+        'PanelDekaden
         '
-        Me.Panel2.Visible = False
-        Me.Panel2.Location = New System.Drawing.Point(248, 148)
-        Me.Panel2.Name = "Panel2"
-        Me.Panel2.Size = New System.Drawing.Size(760, 540)
-        Me.Panel2.TabIndex = 80
-        Me.Panel2.Controls.Add(Me.Label7)
-        Me.Panel2.Controls.Add(Me.CZahlen)
-        Me.Panel2.Controls.Add(Me.CK70)
-        Me.Panel2.Controls.Add(Me.Label8)
-        Me.Panel2.Controls.Add(Me.Label9)
-        Me.Panel2.Controls.Add(Me.Label10)
-        Me.Panel2.Controls.Add(Me.Label11)
-        Me.Panel2.Controls.Add(Me.Label12)
-        Me.Panel2.Controls.Add(Me.Label13)
-        Me.Panel2.Controls.Add(Me.Label14)
-        Me.Panel2.Controls.Add(Me.TDekaden0)
-        Me.Panel2.Controls.Add(Me.TDekaden1)
-        Me.Panel2.Controls.Add(Me.TDekaden2)
-        Me.Panel2.Controls.Add(Me.TDekaden3)
-        Me.Panel2.Controls.Add(Me.TDekaden4)
-        Me.Panel2.Controls.Add(Me.TDekaden5)
-        Me.Panel2.Controls.Add(Me.TDekaden6)
-        Me.Panel2.Controls.Add(Me.Label15)
-        Me.Panel2.Controls.Add(Me.CDekaden)
-        Me.Panel2.Controls.Add(Me.CK701)
-        Me.Panel2.Controls.Add(Me.TDekadenÜbersicht0)
-        Me.Panel2.Controls.Add(Me.TDekadenÜbersicht1)
-        Me.Panel2.Controls.Add(Me.TDekadenÜbersicht2)
-        Me.Panel2.Controls.Add(Me.TDekadenÜbersicht3)
-        Me.Panel2.Controls.Add(Me.TDekadenÜbersicht4)
-        Me.Panel2.Controls.Add(Me.TDekadenÜbersicht5)
-        Me.Panel2.Controls.Add(Me.TDekadenÜbersicht6)
+        Me.PanelDekaden.Visible = False
+        Me.PanelDekaden.Location = New System.Drawing.Point(248, 148)
+        Me.PanelDekaden.Name = "PanelDekaden"
+        Me.PanelDekaden.Size = New System.Drawing.Size(760, 540)
+        Me.PanelDekaden.TabIndex = 80
+        Me.PanelDekaden.Controls.Add(Me.Label7)
+        Me.PanelDekaden.Controls.Add(Me.CZahlen)
+        Me.PanelDekaden.Controls.Add(Me.CK70)
+        Me.PanelDekaden.Controls.Add(Me.Label8)
+        Me.PanelDekaden.Controls.Add(Me.Label9)
+        Me.PanelDekaden.Controls.Add(Me.Label10)
+        Me.PanelDekaden.Controls.Add(Me.Label11)
+        Me.PanelDekaden.Controls.Add(Me.Label12)
+        Me.PanelDekaden.Controls.Add(Me.Label13)
+        Me.PanelDekaden.Controls.Add(Me.Label14)
+        Me.PanelDekaden.Controls.Add(Me.TDekaden0)
+        Me.PanelDekaden.Controls.Add(Me.TDekaden1)
+        Me.PanelDekaden.Controls.Add(Me.TDekaden2)
+        Me.PanelDekaden.Controls.Add(Me.TDekaden3)
+        Me.PanelDekaden.Controls.Add(Me.TDekaden4)
+        Me.PanelDekaden.Controls.Add(Me.TDekaden5)
+        Me.PanelDekaden.Controls.Add(Me.TDekaden6)
+        Me.PanelDekaden.Controls.Add(Me.Label15)
+        Me.PanelDekaden.Controls.Add(Me.CDekaden)
+        Me.PanelDekaden.Controls.Add(Me.CK701)
+        Me.PanelDekaden.Controls.Add(Me.TDekadenÜbersicht0)
+        Me.PanelDekaden.Controls.Add(Me.TDekadenÜbersicht1)
+        Me.PanelDekaden.Controls.Add(Me.TDekadenÜbersicht2)
+        Me.PanelDekaden.Controls.Add(Me.TDekadenÜbersicht3)
+        Me.PanelDekaden.Controls.Add(Me.TDekadenÜbersicht4)
+        Me.PanelDekaden.Controls.Add(Me.TDekadenÜbersicht5)
+        Me.PanelDekaden.Controls.Add(Me.TDekadenÜbersicht6)
         '
         'Label7
         '
@@ -1187,25 +1187,25 @@ Partial Class FrmMain
         Me.TDekadenÜbersicht6.Size = New System.Drawing.Size(80, 20)
         Me.TDekadenÜbersicht6.TabIndex = 107
         '
-        'Panel3
+        'PanelStatistik
         '
-        Me.Panel3.Visible = False
-        Me.Panel3.Location = New System.Drawing.Point(248, 148)
-        Me.Panel3.Name = "Panel3"
-        Me.Panel3.Size = New System.Drawing.Size(760, 540)
-        Me.Panel3.TabIndex = 108
-        Me.Panel3.Controls.Add(Me.Label6)
-        Me.Panel3.Controls.Add(Me.CoStatistik)
-        Me.Panel3.Controls.Add(Me.LAnzeige)
-        Me.Panel3.Controls.Add(Me.CoAnzeige)
-        Me.Panel3.Controls.Add(Me.LZiehungen_Fav)
-        Me.Panel3.Controls.Add(Me.CoZiehungen)
-        Me.Panel3.Controls.Add(Me.LZahl)
-        Me.Panel3.Controls.Add(Me.CoZahl)
-        Me.Panel3.Controls.Add(Me.LMinimum)
-        Me.Panel3.Controls.Add(Me.CoMinimum)
-        Me.Panel3.Controls.Add(Me.GridStat)
-        Me.Panel3.Controls.Add(Me.ChartStat)
+        Me.PanelStatistik.Visible = False
+        Me.PanelStatistik.Location = New System.Drawing.Point(248, 148)
+        Me.PanelStatistik.Name = "PanelStatistik"
+        Me.PanelStatistik.Size = New System.Drawing.Size(760, 540)
+        Me.PanelStatistik.TabIndex = 108
+        Me.PanelStatistik.Controls.Add(Me.Label6)
+        Me.PanelStatistik.Controls.Add(Me.CoStatistik)
+        Me.PanelStatistik.Controls.Add(Me.LAnzeige)
+        Me.PanelStatistik.Controls.Add(Me.CoAnzeige)
+        Me.PanelStatistik.Controls.Add(Me.LZiehungen_Fav)
+        Me.PanelStatistik.Controls.Add(Me.CoZiehungen)
+        Me.PanelStatistik.Controls.Add(Me.LZahl)
+        Me.PanelStatistik.Controls.Add(Me.CoZahl)
+        Me.PanelStatistik.Controls.Add(Me.LMinimum)
+        Me.PanelStatistik.Controls.Add(Me.CoMinimum)
+        Me.PanelStatistik.Controls.Add(Me.GridStat)
+        Me.PanelStatistik.Controls.Add(Me.ChartStat)
         '
         'Label6
         '
@@ -1316,9 +1316,9 @@ Partial Class FrmMain
         'ColorDialog1
         '
         '
-        'Timer2
+        'tmrCountDown
         '
-        Me.Timer2.Interval = 1000
+        Me.tmrCountDown.Interval = 1000
         '
         'tmrAlarmEinblenden
         '
@@ -1366,9 +1366,9 @@ Partial Class FrmMain
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1016, 741)
-        Me.Controls.Add(Me.Panel3)
-        Me.Controls.Add(Me.Panel2)
-        Me.Controls.Add(Me.Panel1)
+        Me.Controls.Add(Me.PanelStatistik)
+        Me.Controls.Add(Me.PanelDekaden)
+        Me.Controls.Add(Me.PanelZiehungen)
         Me.Controls.Add(Me.TBadTen19)
         Me.Controls.Add(Me.TBadTen18)
         Me.Controls.Add(Me.TBadTen17)
@@ -1453,11 +1453,11 @@ Partial Class FrmMain
         CType(Me.Grid_Ranking, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GridKeno, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GridStat, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.Panel1.ResumeLayout(False)
-        Me.Panel2.ResumeLayout(False)
-        Me.Panel2.PerformLayout()
-        Me.Panel3.ResumeLayout(False)
-        Me.Panel3.PerformLayout()
+        Me.PanelZiehungen.ResumeLayout(False)
+        Me.PanelDekaden.ResumeLayout(False)
+        Me.PanelDekaden.PerformLayout()
+        Me.PanelStatistik.ResumeLayout(False)
+        Me.PanelStatistik.PerformLayout()
         Me.MenuTray.ResumeLayout(False)
         Me.ResumeLayout(False)
         Me.PerformLayout()

@@ -142,7 +142,7 @@ Partial Public Class FrmMain
     ''' </summary>
     Private LetzteRestzeit As Double
 
-    Private Sub Timer2_Tick(sender As Object, e As System.EventArgs) Handles Timer2.Tick
+    Private Sub tmrCountDown_Tick(sender As Object, e As System.EventArgs) Handles tmrCountDown.Tick
 
         Dim dtmNow As Date
         Dim sVal As String
@@ -328,8 +328,8 @@ Partial Public Class FrmMain
     End Sub
 
     ''' <summary>
-    ''' Dispatches on the ribbon control ID. IDs 1024 and 1025 both use Panel1 and switch between
-    ''' the grid and the chart, while 1026 and 1027 show the other panels.
+    ''' Dispatches on the ribbon control ID. IDs 1024 and 1025 both use PanelZiehungen and switch
+    ''' between the grid and the chart, while 1026 and 1027 show the other panels.
     ''' </summary>
     Private Sub Ribbon_Execute(sender As Object, e As AxXtremeCommandBars._DCommandBarsEvents_ExecuteEvent) Handles Ribbon.Execute
         Dim ctrl As XtremeCommandBars.ICommandBarControl
@@ -339,28 +339,28 @@ Partial Public Class FrmMain
         Select Case ctrl.Id             'ID holen
             '"Start"
             Case 1024
-                Panel1.Visible = True
-                Panel2.Visible = False
-                Panel3.Visible = False
+                PanelZiehungen.Visible = True
+                PanelDekaden.Visible = False
+                PanelStatistik.Visible = False
 
                 ChartTopTen.Visible = False
                 GridKeno.Visible = True
             Case 1025
-                Panel1.Visible = True
-                Panel2.Visible = False
-                Panel3.Visible = False
+                PanelZiehungen.Visible = True
+                PanelDekaden.Visible = False
+                PanelStatistik.Visible = False
 
                 ChartTopTen.Visible = True
                 GridKeno.Visible = False
 
             Case 1026
-                Panel1.Visible = False
-                Panel2.Visible = True
-                Panel3.Visible = False
+                PanelZiehungen.Visible = False
+                PanelDekaden.Visible = True
+                PanelStatistik.Visible = False
             Case 1027
-                Panel1.Visible = False
-                Panel2.Visible = False
-                Panel3.Visible = True
+                PanelZiehungen.Visible = False
+                PanelDekaden.Visible = False
+                PanelStatistik.Visible = True
             Case 1020   'Demo
                 FrmDemo.Show()
             Case 1021

@@ -68,9 +68,9 @@ Partial Public Class FrmMain
             Me.Controls("LastTT" + i.ToString()).BackColor = System.Drawing.Color.FromArgb((192 + i * 7), 0, 192)
         Next
         ' All three panels share one position, so they overlap.
-        Panel1.Location = New System.Drawing.Point(248, 148)
-        Panel2.Location = New System.Drawing.Point(248, 148)
-        Panel3.Location = New System.Drawing.Point(248, 148)
+        PanelZiehungen.Location = New System.Drawing.Point(248, 148)
+        PanelDekaden.Location = New System.Drawing.Point(248, 148)
+        PanelStatistik.Location = New System.Drawing.Point(248, 148)
         ckMarkieren.Checked = ShowColors
         CoSortieren.SelectedIndex = AnzeigeReihenfolge
         coFarben.SelectedIndex = ColorStyle
@@ -192,7 +192,7 @@ Partial Public Class FrmMain
         End If
         If AutomatischesProgrammUpdate = 1 Then CheckUpdate()
 
-        Timer2.Enabled = True
+        tmrCountDown.Enabled = True
     End Sub
     Private Sub Read_Registry()
         Dim regKey As Microsoft.Win32.RegistryKey
@@ -398,9 +398,9 @@ Partial Public Class FrmMain
         ' Set_Theme reads the global colours set above. The panels are recoloured afterwards, and
         ' the options page last.
         Call Set_Theme(Me)
-        Panel1.BackColor = ModPublicRibbon.GlobalBackColor
-        Panel2.BackColor = ModPublicRibbon.GlobalBackColor
-        Panel3.BackColor = ModPublicRibbon.GlobalBackColor
+        PanelZiehungen.BackColor = ModPublicRibbon.GlobalBackColor
+        PanelDekaden.BackColor = ModPublicRibbon.GlobalBackColor
+        PanelStatistik.BackColor = ModPublicRibbon.GlobalBackColor
         Call BackstageView.SetTheme(Ribbon.VisualTheme)
         Call Ribbon.RecalcLayout()
         Call Set_Theme(PageOptionen)

@@ -119,53 +119,53 @@ Partial Class FrmMain
 
             ' All result boxes are reset first, so a failure partway through leaves zeros rather
             ' than the previous results.
-            Panel2.Controls("TDekaden" & Dek.ToString).Text = "0"
+            PanelDekaden.Controls("TDekaden" & Dek.ToString).Text = "0"
         Next
         For DekÜber As Integer = 0 To 6
-            Panel2.Controls("TDekadenÜbersicht" & DekÜber.ToString).Text = "0"
+            PanelDekaden.Controls("TDekadenÜbersicht" & DekÜber.ToString).Text = "0"
         Next
         ' The first range starts at 1 because there is no number 0. The check box adds 70, which
         ' no other range reaches, to that range.
         If CK70.Checked = True Then
-            Panel2.Controls("TDekaden0").Text = Get_Zahl(1, 9, Zahlen, True)
+            PanelDekaden.Controls("TDekaden0").Text = Get_Zahl(1, 9, Zahlen, True)
         Else
-            Panel2.Controls("TDekaden0").Text = Get_Zahl(1, 9, Zahlen)
+            PanelDekaden.Controls("TDekaden0").Text = Get_Zahl(1, 9, Zahlen)
         End If
-        Panel2.Controls("TDekaden1").Text = Get_Zahl(10, 19, Zahlen)
-        Panel2.Controls("TDekaden2").Text = Get_Zahl(20, 29, Zahlen)
-        Panel2.Controls("TDekaden3").Text = Get_Zahl(30, 39, Zahlen)
-        Panel2.Controls("TDekaden4").Text = Get_Zahl(40, 49, Zahlen)
-        Panel2.Controls("TDekaden5").Text = Get_Zahl(50, 59, Zahlen)
-        Panel2.Controls("TDekaden6").Text = Get_Zahl(60, 69, Zahlen)
+        PanelDekaden.Controls("TDekaden1").Text = Get_Zahl(10, 19, Zahlen)
+        PanelDekaden.Controls("TDekaden2").Text = Get_Zahl(20, 29, Zahlen)
+        PanelDekaden.Controls("TDekaden3").Text = Get_Zahl(30, 39, Zahlen)
+        PanelDekaden.Controls("TDekaden4").Text = Get_Zahl(40, 49, Zahlen)
+        PanelDekaden.Controls("TDekaden5").Text = Get_Zahl(50, 59, Zahlen)
+        PanelDekaden.Controls("TDekaden6").Text = Get_Zahl(60, 69, Zahlen)
 
         ' The combo index selects which overview function fills the second row of boxes. CK701
         ' adds 70 to the first overview range in the same way that CK70 does for the first row.
         If CDekaden.SelectedIndex = 1 Then
             If CK701.Checked = True Then
-                Panel2.Controls("TDekadenÜbersicht0").Text = Get_All_Dekaden(1, 9, True)
+                PanelDekaden.Controls("TDekadenÜbersicht0").Text = Get_All_Dekaden(1, 9, True)
             Else
-                Panel2.Controls("TDekadenÜbersicht0").Text = Get_All_Dekaden(1, 9, False)
+                PanelDekaden.Controls("TDekadenÜbersicht0").Text = Get_All_Dekaden(1, 9, False)
             End If
 
-            Panel2.Controls("TDekadenÜbersicht1").Text = Get_All_Dekaden(10, 19, False)
-            Panel2.Controls("TDekadenÜbersicht2").Text = Get_All_Dekaden(20, 29, False)
-            Panel2.Controls("TDekadenÜbersicht3").Text = Get_All_Dekaden(30, 39, False)
-            Panel2.Controls("TDekadenÜbersicht4").Text = Get_All_Dekaden(40, 49, False)
-            Panel2.Controls("TDekadenÜbersicht5").Text = Get_All_Dekaden(50, 59, False)
-            Panel2.Controls("TDekadenÜbersicht6").Text = Get_All_Dekaden(60, 69, False)
+            PanelDekaden.Controls("TDekadenÜbersicht1").Text = Get_All_Dekaden(10, 19, False)
+            PanelDekaden.Controls("TDekadenÜbersicht2").Text = Get_All_Dekaden(20, 29, False)
+            PanelDekaden.Controls("TDekadenÜbersicht3").Text = Get_All_Dekaden(30, 39, False)
+            PanelDekaden.Controls("TDekadenÜbersicht4").Text = Get_All_Dekaden(40, 49, False)
+            PanelDekaden.Controls("TDekadenÜbersicht5").Text = Get_All_Dekaden(50, 59, False)
+            PanelDekaden.Controls("TDekadenÜbersicht6").Text = Get_All_Dekaden(60, 69, False)
         Else
             If CK701.Checked = True Then
-                Panel2.Controls("TDekadenÜbersicht0").Text = Get_All_Dekaden_Auswahl(1, 9, True)
+                PanelDekaden.Controls("TDekadenÜbersicht0").Text = Get_All_Dekaden_Auswahl(1, 9, True)
             Else
-                Panel2.Controls("TDekadenÜbersicht0").Text = Get_All_Dekaden_Auswahl(1, 9, False)
+                PanelDekaden.Controls("TDekadenÜbersicht0").Text = Get_All_Dekaden_Auswahl(1, 9, False)
             End If
 
-            Panel2.Controls("TDekadenÜbersicht1").Text = Get_All_Dekaden_Auswahl(10, 19, False)
-            Panel2.Controls("TDekadenÜbersicht2").Text = Get_All_Dekaden_Auswahl(20, 29, False)
-            Panel2.Controls("TDekadenÜbersicht3").Text = Get_All_Dekaden_Auswahl(30, 39, False)
-            Panel2.Controls("TDekadenÜbersicht4").Text = Get_All_Dekaden_Auswahl(40, 49, False)
-            Panel2.Controls("TDekadenÜbersicht5").Text = Get_All_Dekaden_Auswahl(50, 59, False)
-            Panel2.Controls("TDekadenÜbersicht6").Text = Get_All_Dekaden_Auswahl(60, 69, False)
+            PanelDekaden.Controls("TDekadenÜbersicht1").Text = Get_All_Dekaden_Auswahl(10, 19, False)
+            PanelDekaden.Controls("TDekadenÜbersicht2").Text = Get_All_Dekaden_Auswahl(20, 29, False)
+            PanelDekaden.Controls("TDekadenÜbersicht3").Text = Get_All_Dekaden_Auswahl(30, 39, False)
+            PanelDekaden.Controls("TDekadenÜbersicht4").Text = Get_All_Dekaden_Auswahl(40, 49, False)
+            PanelDekaden.Controls("TDekadenÜbersicht5").Text = Get_All_Dekaden_Auswahl(50, 59, False)
+            PanelDekaden.Controls("TDekadenÜbersicht6").Text = Get_All_Dekaden_Auswahl(60, 69, False)
         End If
 
     End Function

@@ -119,13 +119,13 @@ Partial Public Class FrmMain
         On Error Resume Next
         Ribbon.RecalcLayout()
         Ribbon.GetClientRect(RibbonRect.Left, RibbonRect.Top, RibbonRect.Right, RibbonRect.Bottom)
-        ChartTopTen.Width = Panel1.Width
-        ChartTopTen.Height = Panel1.Height
-        ' GridStat fills Panel1 below a 50 pixel band at the top.
+        ChartTopTen.Width = PanelZiehungen.Width
+        ChartTopTen.Height = PanelZiehungen.Height
+        ' GridStat fills PanelZiehungen below a 50 pixel band at the top.
         GridStat.Top = 50
         GridStat.Left = 0
-        GridStat.Height = Panel1.Height - 50
-        GridStat.Width = Panel1.Width
+        GridStat.Height = PanelZiehungen.Height - 50
+        GridStat.Width = PanelZiehungen.Width
 
     End Sub
 

@@ -15,7 +15,7 @@ Partial Class FrmMain
     Friend WithEvents Timer1 As Timer
     Friend WithEvents PBar1 As ProgressBar
     Friend WithEvents lblCountDown As Label
-    Friend WithEvents Timer2 As Timer
+    Friend WithEvents tmrCountDown As Timer
     Friend WithEvents Label20 As Label
     Friend WithEvents TrayIcon1 As NotifyIcon
     Friend WithEvents tmrAlarmEinblenden As Timer
@@ -33,8 +33,8 @@ Partial Class FrmMain
     Friend WithEvents StatusLabelMessage As ToolStripStatusLabel
     Friend WithEvents Ribbon As AxXtremeCommandBars.AxCommandBars
     Friend WithEvents ImageManager As AxXtremeCommandBars.AxImageManager
-    Friend WithEvents Panel1 As Panel
-    Friend WithEvents Panel2 As Panel
+    Friend WithEvents PanelZiehungen As Panel
+    Friend WithEvents PanelDekaden As Panel
     Friend WithEvents Label19 As Label
     Friend WithEvents Label18 As Label
     Friend WithEvents Label17 As Label

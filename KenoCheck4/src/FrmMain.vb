@@ -29,7 +29,7 @@ Partial Public Class FrmMain
 	Private components As System.ComponentModel.IContainer
 
 	Friend WithEvents Label6 As Label
-	Friend WithEvents Panel3 As Panel
+	Friend WithEvents PanelStatistik As Panel
 	Friend WithEvents ChartStat As DataVisualization.Charting.Chart
 	Friend WithEvents LAnzeige_All As Label
 	Friend WithEvents LMinimum As Label
