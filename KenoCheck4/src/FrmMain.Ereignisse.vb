@@ -328,8 +328,8 @@ Partial Public Class FrmMain
     End Sub
 
     ''' <summary>
-    ''' Dispatches on the ribbon control ID. IDs 1024 and 1025 both use PanelZiehungen and switch
-    ''' between the grid and the chart, while 1026 and 1027 show the other panels.
+    ''' Dispatches on the ribbon control ID. ID_Ziehungen and ID_TopTen both use PanelZiehungen and
+    ''' switch between the grid and the chart, while ID_Dekaden and ID_Statistik show the other panels.
     ''' </summary>
     Private Sub Ribbon_Execute(sender As Object, e As AxXtremeCommandBars._DCommandBarsEvents_ExecuteEvent) Handles Ribbon.Execute
         Dim ctrl As XtremeCommandBars.ICommandBarControl
@@ -338,14 +338,14 @@ Partial Public Class FrmMain
 
         Select Case ctrl.Id             'ID holen
             '"Start"
-            Case 1024
+            Case ID_Ziehungen
                 PanelZiehungen.Visible = True
                 PanelDekaden.Visible = False
                 PanelStatistik.Visible = False
 
                 ChartTopTen.Visible = False
                 GridKeno.Visible = True
-            Case 1025
+            Case ID_TopTen
                 PanelZiehungen.Visible = True
                 PanelDekaden.Visible = False
                 PanelStatistik.Visible = False
@@ -353,41 +353,41 @@ Partial Public Class FrmMain
                 ChartTopTen.Visible = True
                 GridKeno.Visible = False
 
-            Case 1026
+            Case ID_Dekaden
                 PanelZiehungen.Visible = False
                 PanelDekaden.Visible = True
                 PanelStatistik.Visible = False
-            Case 1027
+            Case ID_Statistik
                 PanelZiehungen.Visible = False
                 PanelDekaden.Visible = False
                 PanelStatistik.Visible = True
             Case 1020   'Demo
                 FrmDemo.Show()
-            Case 1021
+            Case ID_Cyrelin_Facebook
                 Process.Start("https://www.facebook.com/examplesoft")
-            Case 1022
+            Case ID_Cyrelin_Google
                 Process.Start("https://plus.google.com/+ExamplesoftPage")
-            Case 1023
+            Case ID_Cyrelin_Twitter
                 Process.Start("https://www.twitter.com/examplesoft")
             ' AppClosing is set before Close so the countdown stops updating during shutdown.
-            Case 1001
+            Case ID_Exit
                 AppClosing = True
                 Me.Close()
-            Case 1003
+            Case ID_Print
                 FrmDemo.Show()
-            Case 1011
+            Case ID_About
                 FrmAbout.Show(Me)
-            Case 1006
+            Case ID_Gewinnauskunft
                 FrmGewinnAuskunft.Show()
-            Case 1013
+            Case ID_Tipp
                 FrmTipp.Show()
-            Case 1012
+            Case ID_Kombis
                 FrmKombis.Show()
-            Case 1010       'Hilfe
+            Case ID_Open_Help       'Hilfe
                 ' The help file is expected next to the executable.
                 Help.ShowHelp(Me, My.Application.Info.DirectoryPath + "\Hilfe.chm", "")
 
-            Case 1008
+            Case ID_Internet_Update
                 If ServerProtokollierung = True Then
                     'Log-Datei anzeigen
                     FrmLog.Show()
@@ -398,11 +398,11 @@ Partial Public Class FrmMain
                 Else
                     FrmDemo.Show()
                 End If
-            Case 1005
+            Case ID_Export
                 FrmDemo.Show()
-            Case 1019
+            Case ID_Open_Default
                 FrmDemo.Show()
-            Case 1018
+            Case ID_Open_File
                 FrmDemo.Show()
         End Select
     End Sub

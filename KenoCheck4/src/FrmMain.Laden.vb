@@ -359,9 +359,9 @@ Partial Public Class FrmMain
         ' Requires RibbonBarKeno, so Make_Ribbon must run first.
         BackstageView = Ribbon.CreateCommandBar("CXTPRibbonBackstageView")
         RibbonBarKeno.AddSystemButton().CommandBar = BackstageView
-        ' Tab 1014 hosts PageOptionen by its window handle.
-        ControlOptions = BackstageView.AddTab(1014, "Optionen", PageOptionen.Handle.ToInt32)
-        BackstageView.AddCommand(1001, "Beenden")
+        ' Tab ID_Options hosts PageOptionen by its window handle.
+        ControlOptions = BackstageView.AddTab(ID_Options, "Optionen", PageOptionen.Handle.ToInt32)
+        BackstageView.AddCommand(ID_Exit, "Beenden")
         BackstageView.SetTheme(Ribbon.VisualTheme)
 
         ' The theme is applied before InitOptions fills the page.

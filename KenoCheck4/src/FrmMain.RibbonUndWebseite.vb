@@ -53,41 +53,41 @@ Partial Public Class FrmMain
         ' Hilfe.
         Dim tabHP = RibbonBarKeno.InsertTab(0, "&Hilfe")
         tabHP.Visible = True
-        Dim groups1 = tabHP.Groups.AddGroup("&Hilfe", 1009)
-        Btn = groups1.Add(XtremeCommandBars.XTPControlType.xtpControlButton, 1010, "Hilfe öffnen")
-        Btn = groups1.Add(XtremeCommandBars.XTPControlType.xtpControlButton, 1011, "Über KenoCheck")
-        Btn = groups1.Add(XtremeCommandBars.XTPControlType.xtpControlButton, 1021, "&Jetzt Fan von CYRELIN auf Facebook werden")
-        Btn = groups1.Add(XtremeCommandBars.XTPControlType.xtpControlButton, 1023, "&Jetzt CYRELIN auf Twitter folgen")
-        Btn = groups1.Add(XtremeCommandBars.XTPControlType.xtpControlButton, 1022, "&Jetzt CYRELIN auf Google+ folgen")
+        Dim groups1 = tabHP.Groups.AddGroup("&Hilfe", ID_Hilfe)
+        Btn = groups1.Add(XtremeCommandBars.XTPControlType.xtpControlButton, ID_Open_Help, "Hilfe öffnen")
+        Btn = groups1.Add(XtremeCommandBars.XTPControlType.xtpControlButton, ID_About, "Über KenoCheck")
+        Btn = groups1.Add(XtremeCommandBars.XTPControlType.xtpControlButton, ID_Cyrelin_Facebook, "&Jetzt Fan von CYRELIN auf Facebook werden")
+        Btn = groups1.Add(XtremeCommandBars.XTPControlType.xtpControlButton, ID_Cyrelin_Twitter, "&Jetzt CYRELIN auf Twitter folgen")
+        Btn = groups1.Add(XtremeCommandBars.XTPControlType.xtpControlButton, ID_Cyrelin_Google, "&Jetzt CYRELIN auf Google+ folgen")
 
         Dim tabView = RibbonBarKeno.InsertTab(0, "&Ansicht")
         tabView.Visible = True
-        Dim groups3 = tabView.Groups.AddGroup("&Ansicht", 1004)
+        Dim groups3 = tabView.Groups.AddGroup("&Ansicht", ID_View)
 
-        Btn = groups3.Add(XtremeCommandBars.XTPControlType.xtpControlButton, 1008, "Ziehungen aktualisieren")
-        Btn = groups3.Add(XtremeCommandBars.XTPControlType.xtpControlButton, 1024, "Ziehungen anzeigen")
-        Btn = groups3.Add(XtremeCommandBars.XTPControlType.xtpControlButton, 1025, "Top Ten anzeigen")
-        Btn = groups3.Add(XtremeCommandBars.XTPControlType.xtpControlButton, 1026, "Dekaden anzeigen")
-        Btn = groups3.Add(XtremeCommandBars.XTPControlType.xtpControlButton, 1027, "Statistik anzeigen")
-        Dim groups4 = tabView.Groups.AddGroup("&Tools", 1028)
-        Btn = groups4.Add(XtremeCommandBars.XTPControlType.xtpControlButton, 1006, "Gewinnauskunft")
-        Btn = groups4.Add(XtremeCommandBars.XTPControlType.xtpControlButton, 1012, "Kombinationen suchen")
-        Btn = groups4.Add(XtremeCommandBars.XTPControlType.xtpControlButton, 1013, "Tipp erstellen")
+        Btn = groups3.Add(XtremeCommandBars.XTPControlType.xtpControlButton, ID_Internet_Update, "Ziehungen aktualisieren")
+        Btn = groups3.Add(XtremeCommandBars.XTPControlType.xtpControlButton, ID_Ziehungen, "Ziehungen anzeigen")
+        Btn = groups3.Add(XtremeCommandBars.XTPControlType.xtpControlButton, ID_TopTen, "Top Ten anzeigen")
+        Btn = groups3.Add(XtremeCommandBars.XTPControlType.xtpControlButton, ID_Dekaden, "Dekaden anzeigen")
+        Btn = groups3.Add(XtremeCommandBars.XTPControlType.xtpControlButton, ID_Statistik, "Statistik anzeigen")
+        Dim groups4 = tabView.Groups.AddGroup("&Tools", ID_Tools)
+        Btn = groups4.Add(XtremeCommandBars.XTPControlType.xtpControlButton, ID_Gewinnauskunft, "Gewinnauskunft")
+        Btn = groups4.Add(XtremeCommandBars.XTPControlType.xtpControlButton, ID_Kombis, "Kombinationen suchen")
+        Btn = groups4.Add(XtremeCommandBars.XTPControlType.xtpControlButton, ID_Tipp, "Tipp erstellen")
         Dim tabFile = RibbonBarKeno.InsertTab(0, "&Datei")
         tabFile.Visible = True
-        Dim groups = tabFile.Groups.AddGroup("&Datei öffnen", 1002)
-        Btn = groups.Add(XtremeCommandBars.XTPControlType.xtpControlButton, 1018, "Datenbank öffnen")
-        Btn = groups.Add(XtremeCommandBars.XTPControlType.xtpControlButton, 1003, "Drucken")
-        Btn = groups.Add(XtremeCommandBars.XTPControlType.xtpControlButton, 1019, "Standard Datenbank laden")
-        Btn = groups.Add(XtremeCommandBars.XTPControlType.xtpControlButton, 1005, "Exportieren")
+        Dim groups = tabFile.Groups.AddGroup("&Datei öffnen", ID_File)
+        Btn = groups.Add(XtremeCommandBars.XTPControlType.xtpControlButton, ID_Open_File, "Datenbank öffnen")
+        Btn = groups.Add(XtremeCommandBars.XTPControlType.xtpControlButton, ID_Print, "Drucken")
+        Btn = groups.Add(XtremeCommandBars.XTPControlType.xtpControlButton, ID_Open_Default, "Standard Datenbank laden")
+        Btn = groups.Add(XtremeCommandBars.XTPControlType.xtpControlButton, ID_Export, "Exportieren")
         tabFile.Selected = True
 
         ' These IDs repeat those of the Hilfe group buttons.
         With Btnsyst.CommandBar.Controls
-            .Add(XtremeCommandBars.XTPControlType.xtpControlButton, 1021, "&Jetzt Fan von CYRELIN auf Facebook werden")
-            .Add(XtremeCommandBars.XTPControlType.xtpControlButton, 1023, "&Jetzt CYRELIN auf Twitter folgen")
-            .Add(XtremeCommandBars.XTPControlType.xtpControlButton, 1022, "&Jetzt CYRELIN auf Google+ folgen")
-            .Add(XtremeCommandBars.XTPControlType.xtpControlButton, 1001, "&Schließen")
+            .Add(XtremeCommandBars.XTPControlType.xtpControlButton, ID_Cyrelin_Facebook, "&Jetzt Fan von CYRELIN auf Facebook werden")
+            .Add(XtremeCommandBars.XTPControlType.xtpControlButton, ID_Cyrelin_Twitter, "&Jetzt CYRELIN auf Twitter folgen")
+            .Add(XtremeCommandBars.XTPControlType.xtpControlButton, ID_Cyrelin_Google, "&Jetzt CYRELIN auf Google+ folgen")
+            .Add(XtremeCommandBars.XTPControlType.xtpControlButton, ID_Exit, "&Schließen")
         End With
 
 
